@@ -1,0 +1,4 @@
+Partial Class MainPage
+    Inherits System.Windows.Forms.Form
+
+End Class
