@@ -1310,6 +1310,7 @@ Partial Class MainPage
         '
         'Timer_Interlock
         '
+        Me.Timer_Interlock.Enabled = True
         Me.Timer_Interlock.Interval = 500
         '
         'Label_FileType
