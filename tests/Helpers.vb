@@ -53,7 +53,11 @@ Module Helpers
         Dim limit As Date = Now.AddSeconds(seconds)
         Do
             Application.DoEvents()
-            If condition() Then Return True
+            Try
+                If condition() Then Return True
+            Catch ex As Exception
+                ' Not yet: the file or value it reads is still to come.
+            End Try
             Thread.Sleep(20)
         Loop While Now < limit
         Return False
@@ -142,7 +146,7 @@ Module Helpers
 
     ''' <summary>Picks the port on a board, sets its line end and presses 開始.</summary>
     Sub Start_Board(index As Integer, port As String, Optional line_end As String = "")
-        Main().ComPortBox(index).Text = port
+        Main().ComPortBox(index).SelectedItem = port
         Main().TextVbcrlfBox(index).Text = line_end
         Main().StartButton(index).PerformClick()
     End Sub

@@ -42,4 +42,161 @@ Public Class ReceiveTests
                  Assert.Equal("開始", Main().StartButton(2).Text)
              End Sub)
     End Sub
+
+    <Fact>
+    Sub Port_Search_Lists_Each_Port_Once_And_A_Picked_Port_Leaves_The_Other_Boards()
+        Dim first As Process = Board("/dev/ttyUSB1", "1")
+        Dim second As Process = Board("/dev/ttyUSB2", "2")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Unlock()
+                     Main().Button_ComPortSearch.PerformClick()
+                     Dim listed As String() = {"---"}.Concat(IO.Ports.SerialPort.GetPortNames().Distinct()).ToArray()
+                     Assert.Contains("/dev/ttyUSB1", listed)
+                     Assert.Contains("/dev/ttyUSB2", listed)
+                     For i As Integer = 0 To 7
+                         Assert.Equal(listed, Main().ComPortBox(i).Items.Cast(Of String)())
+                     Next
+                     Main().ComPortBox(0).SelectedItem = "/dev/ttyUSB1"
+                     For i As Integer = 1 To 7
+                         Assert.DoesNotContain("/dev/ttyUSB1", Main().ComPortBox(i).Items.Cast(Of String)())
+                         Assert.Contains("/dev/ttyUSB2", Main().ComPortBox(i).Items.Cast(Of String)())
+                     Next
+                     Main().ComPortBox(0).SelectedItem = "---"
+                     Assert.Contains("/dev/ttyUSB1", Main().ComPortBox(5).Items.Cast(Of String)())
+                 End Sub)
+        Finally
+            Unplug(first)
+            Unplug(second)
+        End Try
+    End Sub
+
+    ''' <summary>The stamp and the value of each line after the column header.</summary>
+    Private Function Stamped(log As String) As List(Of Tuple(Of Date, String))
+        Return Log_Lines(log).Skip(1).Select(Function(line) Tuple.Create(Date.ParseExact(line.Substring(0, 26), "yyyy/MM/dd HH:mm:ss.ffffff", Globalization.CultureInfo.InvariantCulture), line.Substring(27))).ToList()
+    End Function
+
+    <Theory>
+    <InlineData("millis 轉換", "000")>
+    <InlineData("micros 轉換", "000000")>
+    Sub The_Board_Counter_Becomes_Date_Time_And_Starts_A_New_Base_When_It_Goes_Back(conversion As String, zeros As String)
+        Dim stub As Process = Board("/dev/ttyUSB0", "1" & zeros & ",a", "11" & zeros.Substring(1) & ",b", "125" & zeros.Substring(2) & ",c")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Dim buffer As String = Save_Paths()
+                     Main().TimeBox(0).SelectedItem = "Yes"
+                     Main().TimeType(0).SelectedItem = conversion
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 12))
+                     Stop_Board(0)
+                     Dim lines = Stamped(Directory.GetFiles(buffer)(0))
+                     Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
+                     For i As Integer = 1 To lines.Count - 1
+                         If lines(i).Item2 = "b" Then Assert.Equal(100, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
+                         If lines(i).Item2 = "c" Then Assert.Equal(150, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
+                     Next
+                     Dim restarts As Date() = lines.Where(Function(line) line.Item2 = "a").Select(Function(line) line.Item1).ToArray()
+                     Assert.True(restarts.Length > 2)
+                     For i As Integer = 1 To restarts.Length - 1
+                         Assert.True(restarts(i) > restarts(i - 1))
+                     Next
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Arrival_Time_Stamps_Each_Line_In_Order()
+        Dim stub As Process = Board("/dev/ttyUSB0", "5")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Dim buffer As String = Save_Paths()
+                     Main().TimeBox(0).SelectedItem = "Yes"
+                     Main().TimeType(0).SelectedItem = "自動添加"
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 8))
+                     Stop_Board(0)
+                     Dim lines = Stamped(Directory.GetFiles(buffer)(0))
+                     Assert.All(lines, Sub(line) Assert.Equal("5", line.Item2))
+                     Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
+                     For i As Integer = 1 To lines.Count - 1
+                         Assert.True(lines(i).Item1 >= lines(i - 1).Item1)
+                     Next
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Send_Writes_The_Text_With_A_Line_End_To_Board_1()
+        Dim stub As Process = Board("/dev/ttyUSB0", "1")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Save_Paths()
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Main().TextBox_Send_1.Text = "LED ON"
+                     Main().Button_Send_1.PerformClick()
+                     Assert.Equal("", Main().TextBox_Send_1.Text)
+                     Assert.True(Wait(Function() File.Exists("/tmp/ttyUSB0.sent") AndAlso File.ReadAllText("/tmp/ttyUSB0.sent") = "LED ON" & vbLf, 5))
+                     Stop_Board(0)
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Fast_Mode_Shows_The_Newest_Lines_And_Smooth_Mode_Keeps_The_Line_Limit()
+        Dim stub As Process = Board("/dev/ttyUSB0", "1", "2", "3")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Save_Paths()
+                     Main().Button_OtherSetting.PerformClick()
+                     ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ResetTime1.Text = "6"
+                     Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
+                     Main().CheckBox_Display_Mode.Checked = False
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Main().RichText(0).Lines.Length >= 5))
+                     Pump(1.5)
+                     Assert.InRange(Main().RichText(0).Lines.Length, 5, 6)
+                     Main().CheckBox_Display_Mode.Checked = True
+                     Pump(0.5)
+                     Assert.InRange(Main().RichText(0).Lines.Length, 1, 2)
+                     Assert.Contains(Main().RichText(0).Lines.Last(), {"1", "2", "3"})
+                     Stop_Board(0)
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub A_Line_That_Cannot_Be_Stamped_Stops_The_Board_Unless_Errors_Are_Ignored()
+        Dim stub As Process = Board("/dev/ttyUSB0", "1000,a", "x,b")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Save_Paths()
+                     Main().TimeBox(0).SelectedItem = "Yes"
+                     Main().TimeType(0).SelectedItem = "millis 轉換"
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始"))
+                     Main().CheckBox_ReleaseError.Checked = True
+                     Main().StartButton(0).PerformClick()
+                     Assert.True(Wait(Function() Main().RichText(0).Text.Contains("2000/01/01 00:00:00.000000,99999")))
+                     Pump(1)
+                     Assert.Equal("停止", Main().StartButton(0).Text)
+                     Stop_Board(0)
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
 End Class
