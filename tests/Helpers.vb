@@ -74,8 +74,14 @@ Module Helpers
     Sub Start()
         Process.Start(New ProcessStartInfo("bash", Path.Combine(Stubs, "windows-paths")) With {.UseShellExecute = False}).WaitForExit()
         If Main().Visible Then
-            Main().Close()
-            Main().Dispose()
+            ' The workers and ports of the closed window end, as they do when the program's process ends.
+            Dim closed As ArduinoReciveTool.MainPage = Main()
+            closed.Close()
+            For i As Integer = 0 To 7
+                closed.Recive_BW(i).CancelAsync()
+            Next
+            Wait(Function() Not closed.Recive_BW.Any(Function(worker) worker.IsBusy))
+            closed.Dispose()
         End If
         Main().Show()
         Pump(0.2)

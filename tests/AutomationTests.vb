@@ -1,0 +1,93 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+
+Public Class AutomationTests
+    <Fact>
+    Sub Auto_Receive_Logs_The_Chosen_Board_While_The_Trigger_Meets_The_Condition()
+        Dim trigger As Process = Board("/dev/ttyUSB0", String.Join(" ", Enumerable.Repeat("9", 15).Concat(Enumerable.Repeat("1", 15))))
+        Dim recorder As Process = Board("/dev/ttyUSB1", "7")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Dim buffer As String = Save_Paths()
+                     Dim auto_path As String = New_Folder()
+                     Main().Button_Auto_Receive.PerformClick()
+                     Dim auto = ArduinoReciveTool.My.MyProject.Forms.Auto_Receive
+                     Assert.Equal("No Condition Project Selected !", Answer(DialogResult.OK, Sub() auto.Button_AutoRun_Start.PerformClick()))
+                     auto.ComboBox_Auto_By_Project.SelectedItem = "Arduino 1"
+                     Assert.Equal("Arduino 1 No ComPort Selected !", Answer(DialogResult.OK, Sub() auto.Button_AutoRun_Start.PerformClick()))
+
+                     Main().ComPortBox(0).SelectedItem = "/dev/ttyUSB0"
+                     Main().ComPortBox(1).SelectedItem = "/dev/ttyUSB1"
+                     Main().TextVbcrlfBox(0).Text = ""
+                     Main().TextVbcrlfBox(1).Text = ""
+                     auto.ComboBox_AutoRun_Condition.SelectedItem = "大於"
+                     auto.TextBox_AutoRun_Condition.Text = "5"
+                     auto.TextBox_AutoSave_Path.Text = auto_path
+                     auto.CheckBox_Project2.Checked = True
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.Equal("停止", auto.Button_AutoRun_Start.Text)
+                     Assert.True(Wait(Function() Directory.GetFiles(auto_path).Length > 0, 15))
+                     Dim copied As String() = Log_Lines(Directory.GetFiles(auto_path)(0))
+                     Assert.Equal("--", copied(0))
+                     Assert.True(copied.Length > 3)
+                     Assert.All(copied.Skip(1), Sub(line) Assert.Equal("7", line))
+
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始" And Main().StartButton(1).Text = "開始"))
+                     Assert.False(Main().ArduinoPort(0).IsOpen Or Main().ArduinoPort(1).IsOpen)
+                 End Sub)
+        Finally
+            Unplug(trigger)
+            Unplug(recorder)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub A_Board_That_Was_Receiving_At_Close_Starts_Again_At_The_Next_Start()
+        Dim stub As Process = Board("/dev/ttyUSB0", "4")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Main().TextVbcrlfBox(0).Text = ""
+                     Save_Paths()
+                     Main().CheckBox_Auto_Restart.Checked = True
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Main().RichText(0).Text.Contains("4")))
+                     Start()
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "停止"))
+                     Assert.Equal("/dev/ttyUSB0", Main().ComPortBox(0).Text)
+                     Assert.True(Wait(Function() Main().RichText(0).Lines.Contains("4")))
+                     Stop_Board(0)
+                     Unlock()
+                     Main().CheckBox_Auto_Restart.Checked = False
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Auto_Delete_Removes_The_Boards_Files_Older_Than_Its_Days()
+        OnUi(Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Dim old As String = Path.Combine(buffer, "Arduino 1_20200101000000.csv")
+                 Dim recent As String = Path.Combine(buffer, "Arduino 1_20201231000000.csv")
+                 Dim other As String = Path.Combine(buffer, "Arduino 2_20200101000000.csv")
+                 For Each log As String In {old, recent, other}
+                     File.WriteAllText(log, "--")
+                 Next
+                 File.SetLastWriteTime(old, Now.AddDays(-6))
+                 File.SetLastWriteTime(recent, Now.AddDays(-4))
+                 File.SetLastWriteTime(other, Now.AddDays(-6))
+                 Main().Auto_Delete(0).Checked = True
+                 Main().Auto_Delete_Days(0).Text = "5"
+                 GetType(ArduinoReciveTool.MainPage).GetMethod("Timer_AutoDelete_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main(), {Main().Timer_AutoDelete, EventArgs.Empty})
+                 Assert.True(Wait(Function() Not File.Exists(old) And Not Main().BW_Auto_Delete.IsBusy))
+                 Assert.True(File.Exists(recent))
+                 Assert.True(File.Exists(other))
+             End Sub)
+    End Sub
+End Class
