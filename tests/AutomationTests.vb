@@ -14,6 +14,7 @@ Public Class AutomationTests
                      Dim auto_path As String = New_Folder()
                      Main().Button_Auto_Receive.PerformClick()
                      Dim auto = ArduinoReciveTool.My.MyProject.Forms.Auto_Receive
+                     auto.ComboBox_Auto_By_Project.SelectedItem = "select project"
                      Assert.Equal("No Condition Project Selected !", Answer(DialogResult.OK, Sub() auto.Button_AutoRun_Start.PerformClick()))
                      auto.ComboBox_Auto_By_Project.SelectedItem = "Arduino 1"
                      Assert.Equal("Arduino 1 No ComPort Selected !", Answer(DialogResult.OK, Sub() auto.Button_AutoRun_Start.PerformClick()))
@@ -25,7 +26,9 @@ Public Class AutomationTests
                      auto.ComboBox_AutoRun_Condition.SelectedItem = "大於"
                      auto.TextBox_AutoRun_Condition.Text = "5"
                      auto.TextBox_AutoSave_Path.Text = auto_path
-                     auto.CheckBox_Project2.Checked = True
+                     For Each project As CheckBox In {auto.CheckBox_Project1, auto.CheckBox_Project2, auto.CheckBox_Project3, auto.CheckBox_Project4, auto.CheckBox_Project5, auto.CheckBox_Project6, auto.CheckBox_Project7, auto.CheckBox_Project8}
+                         project.Checked = project Is auto.CheckBox_Project2
+                     Next
                      auto.Button_AutoRun_Start.PerformClick()
                      Assert.Equal("停止", auto.Button_AutoRun_Start.Text)
                      Assert.True(Wait(Function() Directory.GetFiles(auto_path).Length > 0, 15))
@@ -89,5 +92,40 @@ Public Class AutomationTests
                  Assert.True(File.Exists(recent))
                  Assert.True(File.Exists(other))
              End Sub)
+    End Sub
+
+    <Fact>
+    Sub Auto_Receive_That_Was_Running_At_Close_Opens_And_Starts_Again()
+        Dim trigger As Process = Board("/dev/ttyUSB0", "9")
+        Dim recorder As Process = Board("/dev/ttyUSB1", "7")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Main().ComPortBox(0).SelectedItem = "/dev/ttyUSB0"
+                     Main().ComPortBox(1).SelectedItem = "/dev/ttyUSB1"
+                     Main().TextVbcrlfBox(0).Text = ""
+                     Main().TextVbcrlfBox(1).Text = ""
+                     Main().Button_Auto_Receive.PerformClick()
+                     Dim auto = ArduinoReciveTool.My.MyProject.Forms.Auto_Receive
+                     auto.ComboBox_Auto_By_Project.SelectedItem = "Arduino 1"
+                     For Each project As CheckBox In {auto.CheckBox_Project1, auto.CheckBox_Project2, auto.CheckBox_Project3, auto.CheckBox_Project4, auto.CheckBox_Project5, auto.CheckBox_Project6, auto.CheckBox_Project7, auto.CheckBox_Project8}
+                         project.Checked = project Is auto.CheckBox_Project2
+                     Next
+                     Save_Paths()
+                     Main().CheckBox_Auto_Restart.Checked = True
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Main().Recive_BW(1).IsBusy))
+                     Start()
+                     Assert.True(Wait(Function() ArduinoReciveTool.My.MyProject.Forms.Auto_Receive.Button_AutoRun_Start.Text = "停止", 10))
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "停止" And Main().StartButton(1).Text = "停止"))
+                     ArduinoReciveTool.My.MyProject.Forms.Auto_Receive.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始" And Main().StartButton(1).Text = "開始"))
+                     Unlock()
+                     Main().CheckBox_Auto_Restart.Checked = False
+                 End Sub)
+        Finally
+            Unplug(trigger)
+            Unplug(recorder)
+        End Try
     End Sub
 End Class

@@ -74,9 +74,11 @@ Module Helpers
     Sub Start()
         Process.Start(New ProcessStartInfo("bash", Path.Combine(Stubs, "windows-paths")) With {.UseShellExecute = False}).WaitForExit()
         If Main().Visible Then
-            ' The workers and ports of the closed window end, as they do when the program's process ends.
+            ' The windows, workers and ports end, as they do when the program's process ends.
             Dim closed As ArduinoReciveTool.MainPage = Main()
-            closed.Close()
+            For Each window As Form In Application.OpenForms.Cast(Of Form).Reverse().ToArray()
+                window.Close()
+            Next
             For i As Integer = 0 To 7
                 closed.Recive_BW(i).CancelAsync()
             Next
