@@ -38,7 +38,7 @@ Partial Public Class MainPage
             fs1.Write(info, 0, info.Length)
             fs1.Close()
             If Run_Status_now(arduino_index) = 5 Then
-                ' Seconds are read from the third character on, so "5,30" waits 30 seconds.
+                ' Seconds are read from the third character on, so "5:30" waits 30 seconds.
                 Check_Point_Time(arduino_index) = DateAdd("s", Int(Mid(RunModeStatus(arduino_index, 0), 3, RunModeStatus(arduino_index, 0).Length - 2)), Now())
                 Debug.Print("下次檢查時間點為：" & Check_Point_Time(arduino_index).ToString("yyyy-MM-dd HH:mm:ss"))
             ElseIf Run_Status_now(arduino_index) = 1 Then
@@ -208,10 +208,10 @@ Partial Public Class MainPage
 
                 Dim ArrTest() As String = TextString.Split(",")
                 New_Start_Point_Used(Port) = False
-                ' Only lines whose field count equals DataCount plus the counter field get a
-                ' timestamp. When DataCount is 0, every line does. Any other line is returned
+                ' Only lines whose field count equals Columns_Quantity plus the counter field get a
+                ' timestamp. When Columns_Quantity is 0, every line does. Any other line is returned
                 ' unchanged.
-                If DataCount(Port) = 0 Or DataCount(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
+                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
 
                     ' Rebases when the board counter is not above the stored start point. That
                     ' happens after a board reset, or after Start_Time_Point was set to
@@ -291,7 +291,7 @@ Partial Public Class MainPage
             If TextString <> "" Then
                 Dim ArrTest() As String = TextString.Split(",")
                 New_Start_Point_Used(Port) = False
-                If DataCount(Port) = 0 Or DataCount(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
+                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
 
                     If Start_Time_Point(Port) >= Int(ArrTest(0)) Then
                         A_start_time(Port) = Now()

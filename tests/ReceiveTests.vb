@@ -199,4 +199,28 @@ Public Class ReceiveTests
             Unplug(stub)
         End Try
     End Sub
+
+    <Fact>
+    Sub Only_Lines_With_The_Column_Count_Of_Other_Settings_Are_Stamped()
+        Dim stub As Process = Board("/dev/ttyUSB0", "1000,a", "1100,b,extra")
+        Try
+            OnUi(Sub()
+                     Start()
+                     Dim buffer As String = Save_Paths()
+                     Main().Button_OtherSetting.PerformClick()
+                     ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ColunmsCount1.Text = "1"
+                     Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
+                     Main().TimeBox(0).SelectedItem = "Yes"
+                     Main().TimeType(0).SelectedItem = "millis 轉換"
+                     Start_Board(0, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
+                     Stop_Board(0)
+                     Dim lines As String() = Log_Lines(Directory.GetFiles(buffer)(0)).Skip(1).ToArray()
+                     Assert.Contains("1100,b,extra", lines)
+                     Assert.All(lines.Where(Function(line) line.EndsWith(",a")), Sub(line) Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d:\d\d\.\d{6},a$", line))
+                 End Sub)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
 End Class
