@@ -49,26 +49,21 @@ Public Class AutomationTests
 
     <Fact>
     Sub A_Board_That_Was_Receiving_At_Close_Starts_Again_At_The_Next_Start()
-        Dim stub As Process = Board("/dev/ttyUSB0", "4")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Main().TextVbcrlfBox(0).Text = ""
-                     Save_Paths()
-                     Main().CheckBox_Auto_Restart.Checked = True
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Main().RichText(0).Text.Contains("4")))
-                     Start()
-                     Assert.True(Wait(Function() Main().StartButton(0).Text = "停止"))
-                     Assert.Equal("/dev/ttyUSB0", Main().ComPortBox(0).Text)
-                     Assert.True(Wait(Function() Main().RichText(0).Lines.Contains("4")))
-                     Stop_Board(0)
-                     Unlock()
-                     Main().CheckBox_Auto_Restart.Checked = False
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"4"}, Sub()
+                 Start()
+                 Main().TextVbcrlfBox(0).Text = ""
+                 Save_Paths()
+                 Main().CheckBox_Auto_Restart.Checked = True
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Main().RichText(0).Text.Contains("4")))
+                 Start()
+                 Assert.True(Wait(Function() Main().StartButton(0).Text = "停止"))
+                 Assert.Equal("/dev/ttyUSB0", Main().ComPortBox(0).Text)
+                 Assert.True(Wait(Function() Main().RichText(0).Lines.Contains("4")))
+                 Stop_Board(0)
+                 Unlock()
+                 Main().CheckBox_Auto_Restart.Checked = False
+             End Sub)
     End Sub
 
     <Fact>

@@ -122,6 +122,16 @@ Module Helpers
         Return stub
     End Function
 
+    ''' <summary>Runs body on the UI thread while a stand-in board runs at link with these values.</summary>
+    Sub With_Board(link As String, values As String(), body As Action)
+        Dim stub As Process = Board(link, values)
+        Try
+            OnUi(body)
+        Finally
+            Unplug(stub)
+        End Try
+    End Sub
+
     ''' <summary>Ends a stand-in board so that socat removes its link.</summary>
     Sub Unplug(stub As Process)
         Process.Start(New ProcessStartInfo("kill", stub.Id) With {.UseShellExecute = False}).WaitForExit()

@@ -44,21 +44,16 @@ Public Class LockTests
 
     <Fact>
     Sub Settings_And_The_Shortcut_Are_Locked_While_A_Board_Runs()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Save_Paths()
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Pump(0.6)
-                     Assert.All(Settings_Enabled(), Sub(enabled) Assert.False(enabled))
-                     Assert.False(Main().KeyPreview)
-                     Stop_Board(0)
-                     Pump(0.6)
-                     Assert.True(Main().KeyPreview)
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1"}, Sub()
+                 Start()
+                 Save_Paths()
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Pump(0.6)
+                 Assert.All(Settings_Enabled(), Sub(enabled) Assert.False(enabled))
+                 Assert.False(Main().KeyPreview)
+                 Stop_Board(0)
+                 Pump(0.6)
+                 Assert.True(Main().KeyPreview)
+             End Sub)
     End Sub
 End Class

@@ -4,33 +4,28 @@ Imports Xunit
 Public Class ReceiveTests
     <Fact>
     Sub Start_Logs_The_Board_Lines_And_Stop_Copies_The_File()
-        Dim stub As Process = Board("/dev/ttyUSB0", "11", "22", "33")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim archive As String = New_Folder()
-                     Dim buffer As String = Save_Paths(archive)
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.Equal("停止", Main().StartButton(0).Text)
-                     Assert.False(Main().ComPortBox(0).Enabled)
-                     Assert.True(Wait(Function() Main().RichText(0).Text.Contains("33")))
-                     Assert.True(Wait(Function() Directory.GetFiles(buffer).Length = 1 AndAlso Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
-                     Stop_Board(0)
-                     Assert.False(Main().ArduinoPort(0).IsOpen)
-                     Assert.True(Main().ComPortBox(0).Enabled)
+        With_Board("/dev/ttyUSB0", {"11", "22", "33"}, Sub()
+                 Start()
+                 Dim archive As String = New_Folder()
+                 Dim buffer As String = Save_Paths(archive)
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.Equal("停止", Main().StartButton(0).Text)
+                 Assert.False(Main().ComPortBox(0).Enabled)
+                 Assert.True(Wait(Function() Main().RichText(0).Text.Contains("33")))
+                 Assert.True(Wait(Function() Directory.GetFiles(buffer).Length = 1 AndAlso Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
+                 Stop_Board(0)
+                 Assert.False(Main().ArduinoPort(0).IsOpen)
+                 Assert.True(Main().ComPortBox(0).Enabled)
 
-                     Dim log As String = Directory.GetFiles(buffer)(0)
-                     Assert.Matches("/Arduino 1_\d{14}\.csv$", log)
-                     Dim lines As String() = Log_Lines(log)
-                     Assert.Equal("--", lines(0))
-                     For i As Integer = 2 To lines.Length - 1
-                         Assert.Equal({"22", "33", "11"}("11,22,33".Split(",").ToList().IndexOf(lines(i - 1))), lines(i))
-                     Next
-                     Assert.Equal(File.ReadAllText(log), File.ReadAllText(Path.Combine(archive, Path.GetFileName(log))))
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+                 Dim log As String = Directory.GetFiles(buffer)(0)
+                 Assert.Matches("/Arduino 1_\d{14}\.csv$", log)
+                 Dim lines As String() = Log_Lines(log)
+                 Assert.Equal("--", lines(0))
+                 For i As Integer = 2 To lines.Length - 1
+                     Assert.Equal({"22", "33", "11"}("11,22,33".Split(",").ToList().IndexOf(lines(i - 1))), lines(i))
+                 Next
+                 Assert.Equal(File.ReadAllText(log), File.ReadAllText(Path.Combine(archive, Path.GetFileName(log))))
+             End Sub)
     End Sub
 
     <Fact>
@@ -81,146 +76,116 @@ Public Class ReceiveTests
     <InlineData("millis 轉換", "000")>
     <InlineData("micros 轉換", "000000")>
     Sub The_Board_Counter_Becomes_Date_Time_And_Starts_A_New_Base_When_It_Goes_Back(conversion As String, zeros As String)
-        Dim stub As Process = Board("/dev/ttyUSB0", "1" & zeros & ",a", "11" & zeros.Substring(1) & ",b", "125" & zeros.Substring(2) & ",c")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Main().TimeBox(0).SelectedItem = "Yes"
-                     Main().TimeType(0).SelectedItem = conversion
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 12))
-                     Stop_Board(0)
-                     Dim lines = Stamped(Directory.GetFiles(buffer)(0))
-                     Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
-                     For i As Integer = 1 To lines.Count - 1
-                         If lines(i).Item2 = "b" Then Assert.Equal(100, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
-                         If lines(i).Item2 = "c" Then Assert.Equal(150, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
-                     Next
-                     Dim restarts As Date() = lines.Where(Function(line) line.Item2 = "a").Select(Function(line) line.Item1).ToArray()
-                     Assert.True(restarts.Length > 2)
-                     For i As Integer = 1 To restarts.Length - 1
-                         Assert.True(restarts(i) > restarts(i - 1))
-                     Next
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1" & zeros & ",a", "11" & zeros.Substring(1) & ",b", "125" & zeros.Substring(2) & ",c"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Main().TimeBox(0).SelectedItem = "Yes"
+                 Main().TimeType(0).SelectedItem = conversion
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 12))
+                 Stop_Board(0)
+                 Dim lines = Stamped(Directory.GetFiles(buffer)(0))
+                 Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
+                 For i As Integer = 1 To lines.Count - 1
+                     If lines(i).Item2 = "b" Then Assert.Equal(100, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
+                     If lines(i).Item2 = "c" Then Assert.Equal(150, (lines(i).Item1 - lines(i - 1).Item1).TotalMilliseconds)
+                 Next
+                 Dim restarts As Date() = lines.Where(Function(line) line.Item2 = "a").Select(Function(line) line.Item1).ToArray()
+                 Assert.True(restarts.Length > 2)
+                 For i As Integer = 1 To restarts.Length - 1
+                     Assert.True(restarts(i) > restarts(i - 1))
+                 Next
+             End Sub)
     End Sub
 
     <Fact>
     Sub Arrival_Time_Stamps_Each_Line_In_Order()
-        Dim stub As Process = Board("/dev/ttyUSB0", "5")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Main().TimeBox(0).SelectedItem = "Yes"
-                     Main().TimeType(0).SelectedItem = "自動添加"
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 8))
-                     Stop_Board(0)
-                     Dim lines = Stamped(Directory.GetFiles(buffer)(0))
-                     Assert.All(lines, Sub(line) Assert.Equal("5", line.Item2))
-                     Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
-                     For i As Integer = 1 To lines.Count - 1
-                         Assert.True(lines(i).Item1 >= lines(i - 1).Item1)
-                     Next
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"5"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Main().TimeBox(0).SelectedItem = "Yes"
+                 Main().TimeType(0).SelectedItem = "自動添加"
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 8))
+                 Stop_Board(0)
+                 Dim lines = Stamped(Directory.GetFiles(buffer)(0))
+                 Assert.All(lines, Sub(line) Assert.Equal("5", line.Item2))
+                 Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
+                 For i As Integer = 1 To lines.Count - 1
+                     Assert.True(lines(i).Item1 >= lines(i - 1).Item1)
+                 Next
+             End Sub)
     End Sub
 
     <Fact>
     Sub Send_Writes_The_Text_With_A_Line_End_To_Board_1()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Save_Paths()
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Main().TextBox_Send_1.Text = "LED ON"
-                     Main().Button_Send_1.PerformClick()
-                     Assert.Equal("", Main().TextBox_Send_1.Text)
-                     Assert.True(Wait(Function() File.Exists("/tmp/ttyUSB0.sent") AndAlso File.ReadAllText("/tmp/ttyUSB0.sent") = "LED ON" & vbLf, 5))
-                     Stop_Board(0)
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1"}, Sub()
+                 Start()
+                 Save_Paths()
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Main().TextBox_Send_1.Text = "LED ON"
+                 Main().Button_Send_1.PerformClick()
+                 Assert.Equal("", Main().TextBox_Send_1.Text)
+                 Assert.True(Wait(Function() File.Exists("/tmp/ttyUSB0.sent") AndAlso File.ReadAllText("/tmp/ttyUSB0.sent") = "LED ON" & vbLf, 5))
+                 Stop_Board(0)
+             End Sub)
     End Sub
 
     <Fact>
     Sub Fast_Mode_Shows_The_Newest_Lines_And_Smooth_Mode_Keeps_The_Line_Limit()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1", "2", "3")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Save_Paths()
-                     Main().Button_OtherSetting.PerformClick()
-                     ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ResetTime1.Text = "6"
-                     Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
-                     Main().CheckBox_Display_Mode.Checked = False
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Main().RichText(0).Lines.Length >= 5))
-                     Pump(1.5)
-                     Assert.InRange(Main().RichText(0).Lines.Length, 5, 6)
-                     Main().CheckBox_Display_Mode.Checked = True
-                     Pump(0.5)
-                     Assert.InRange(Main().RichText(0).Lines.Length, 1, 2)
-                     Assert.Contains(Main().RichText(0).Lines.Last(), {"1", "2", "3"})
-                     Stop_Board(0)
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1", "2", "3"}, Sub()
+                 Start()
+                 Save_Paths()
+                 Main().Button_OtherSetting.PerformClick()
+                 ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ResetTime1.Text = "6"
+                 Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
+                 Main().CheckBox_Display_Mode.Checked = False
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Main().RichText(0).Lines.Length >= 5))
+                 Pump(1.5)
+                 Assert.InRange(Main().RichText(0).Lines.Length, 5, 6)
+                 Main().CheckBox_Display_Mode.Checked = True
+                 Pump(0.5)
+                 Assert.InRange(Main().RichText(0).Lines.Length, 1, 2)
+                 Assert.Contains(Main().RichText(0).Lines.Last(), {"1", "2", "3"})
+                 Stop_Board(0)
+             End Sub)
     End Sub
 
     <Fact>
     Sub A_Line_That_Cannot_Be_Stamped_Stops_The_Board_Unless_Errors_Are_Ignored()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1000,a", "x,b")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Save_Paths()
-                     Main().TimeBox(0).SelectedItem = "Yes"
-                     Main().TimeType(0).SelectedItem = "millis 轉換"
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始"))
-                     Main().CheckBox_ReleaseError.Checked = True
-                     Main().StartButton(0).PerformClick()
-                     Assert.True(Wait(Function() Main().RichText(0).Text.Contains("2000/01/01 00:00:00.000000,99999")))
-                     Pump(1)
-                     Assert.Equal("停止", Main().StartButton(0).Text)
-                     Stop_Board(0)
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1000,a", "x,b"}, Sub()
+                 Start()
+                 Save_Paths()
+                 Main().TimeBox(0).SelectedItem = "Yes"
+                 Main().TimeType(0).SelectedItem = "millis 轉換"
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Main().StartButton(0).Text = "開始"))
+                 Main().CheckBox_ReleaseError.Checked = True
+                 Main().StartButton(0).PerformClick()
+                 Assert.True(Wait(Function() Main().RichText(0).Text.Contains("2000/01/01 00:00:00.000000,99999")))
+                 Pump(1)
+                 Assert.Equal("停止", Main().StartButton(0).Text)
+                 Stop_Board(0)
+             End Sub)
     End Sub
 
     <Fact>
     Sub Only_Lines_With_The_Column_Count_Of_Other_Settings_Are_Stamped()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1000,a", "1100,b,extra")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Main().Button_OtherSetting.PerformClick()
-                     ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ColunmsCount1.Text = "1"
-                     Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
-                     Main().TimeBox(0).SelectedItem = "Yes"
-                     Main().TimeType(0).SelectedItem = "millis 轉換"
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
-                     Stop_Board(0)
-                     Dim lines As String() = Log_Lines(Directory.GetFiles(buffer)(0)).Skip(1).ToArray()
-                     Assert.Contains("1100,b,extra", lines)
-                     Assert.All(lines.Where(Function(line) line.EndsWith(",a")), Sub(line) Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d:\d\d\.\d{6},a$", line))
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1000,a", "1100,b,extra"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Main().Button_OtherSetting.PerformClick()
+                 ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_ColunmsCount1.Text = "1"
+                 Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
+                 Main().TimeBox(0).SelectedItem = "Yes"
+                 Main().TimeType(0).SelectedItem = "millis 轉換"
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
+                 Stop_Board(0)
+                 Dim lines As String() = Log_Lines(Directory.GetFiles(buffer)(0)).Skip(1).ToArray()
+                 Assert.Contains("1100,b,extra", lines)
+                 Assert.All(lines.Where(Function(line) line.EndsWith(",a")), Sub(line) Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d:\d\d\.\d{6},a$", line))
+             End Sub)
     End Sub
 End Class

@@ -18,46 +18,36 @@ Public Class RunModeTests
 
     <Fact>
     Sub A_Schedule_Logs_Into_A_New_File_At_Its_New_File_Step_And_Stops_By_Itself()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1", "2", "3")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Set_Steps(0, "5:2", "4", "5:1", "2").Button_Apply.PerformClick()
-                     Assert.Equal({"接收模式：", "5.有限接收：2秒", "4.換新檔案儲存", "5.有限接收：1秒", "2.停止 (關閉ComPort連線)"}, Main().RichText(0).Lines)
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始", 15))
-                     Assert.Contains("已關閉連線！", Main().RichText(0).Text)
-                     Assert.False(Main().ArduinoPort(0).IsOpen)
-                     Dim logs As String() = Directory.GetFiles(buffer).OrderBy(Function(name) name).ToArray()
-                     Assert.InRange(logs.Length, 2, 3)
-                     Assert.True(Log_Lines(logs(0)).Length > 5)
-                     Assert.True(Log_Lines(logs(1)).Length > 2)
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1", "2", "3"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Set_Steps(0, "5:2", "4", "5:1", "2").Button_Apply.PerformClick()
+                 Assert.Equal({"接收模式：", "5.有限接收：2秒", "4.換新檔案儲存", "5.有限接收：1秒", "2.停止 (關閉ComPort連線)"}, Main().RichText(0).Lines)
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Main().StartButton(0).Text = "開始", 15))
+                 Assert.Contains("已關閉連線！", Main().RichText(0).Text)
+                 Assert.False(Main().ArduinoPort(0).IsOpen)
+                 Dim logs As String() = Directory.GetFiles(buffer).OrderBy(Function(name) name).ToArray()
+                 Assert.InRange(logs.Length, 2, 3)
+                 Assert.True(Log_Lines(logs(0)).Length > 5)
+                 Assert.True(Log_Lines(logs(1)).Length > 2)
+             End Sub)
     End Sub
 
     <Fact>
     Sub A_Wait_Step_Counts_Down_And_Writes_Nothing()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1", "2", "3")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Set_Steps(0, "5:1", "6:3", "2").Button_Apply.PerformClick()
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Main().RichText(0).Text.StartsWith("等待中")))
-                     Dim size As Long = New FileInfo(Directory.GetFiles(buffer)(0)).Length
-                     Pump(1.5)
-                     Assert.StartsWith("等待中", Main().RichText(0).Text)
-                     Assert.Equal(size, New FileInfo(Directory.GetFiles(buffer)(0)).Length)
-                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始", 10))
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+        With_Board("/dev/ttyUSB0", {"1", "2", "3"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Set_Steps(0, "5:1", "6:3", "2").Button_Apply.PerformClick()
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Main().RichText(0).Text.StartsWith("等待中")))
+                 Dim size As Long = New FileInfo(Directory.GetFiles(buffer)(0)).Length
+                 Pump(1.5)
+                 Assert.StartsWith("等待中", Main().RichText(0).Text)
+                 Assert.Equal(size, New FileInfo(Directory.GetFiles(buffer)(0)).Length)
+                 Assert.True(Wait(Function() Main().StartButton(0).Text = "開始", 10))
+             End Sub)
     End Sub
 
     <Fact>

@@ -4,40 +4,35 @@ Imports Xunit
 Public Class SettingTests
     <Fact>
     Sub Other_Settings_Rename_A_Board_And_Give_Its_New_Logs_The_Header()
-        Dim stub As Process = Board("/dev/ttyUSB0", "1")
-        Try
-            OnUi(Sub()
-                     Start()
-                     Dim buffer As String = Save_Paths()
-                     Main().Button_OtherSetting.PerformClick()
-                     Dim other = ArduinoReciveTool.My.MyProject.Forms.OtherSetting
-                     other.TextBox_Name1.Text = "Pump"
-                     other.TextBox_Title1.Text = "time,value"
-                     other.TextBox_ColunmsCount1.Text = "two"
-                     Assert.Equal("資料數量必須是數字格式！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
-                     other.TextBox_ColunmsCount1.Text = "2"
-                     other.TextBox_ResetTime1.Text = "many"
-                     Assert.Equal("重置時間必須是數字格式！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
-                     Assert.Equal("Arduino 1", Main().Project_Name(0))
-                     Assert.Equal("--", Main().Columns_name(0))
-                     other.TextBox_ResetTime1.Text = "100"
-                     Assert.Equal("套用完成，請記得存檔！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
-                     Assert.Equal("Pump", Main().ArduinoNameBox(0).Text)
-                     Assert.Equal({"Pump_Time", "Time_Pump"}, Main().NameBox(0).Items.Cast(Of String)())
-                     Assert.Equal("Pump_Time", Main().NameBox(0).Text)
-                     Assert.Equal(2, Main().Columns_Quantity(0))
-                     Assert.Equal(100, Main().RichText_Reset_Second(0))
+        With_Board("/dev/ttyUSB0", {"1"}, Sub()
+                 Start()
+                 Dim buffer As String = Save_Paths()
+                 Main().Button_OtherSetting.PerformClick()
+                 Dim other = ArduinoReciveTool.My.MyProject.Forms.OtherSetting
+                 other.TextBox_Name1.Text = "Pump"
+                 other.TextBox_Title1.Text = "time,value"
+                 other.TextBox_ColunmsCount1.Text = "two"
+                 Assert.Equal("資料數量必須是數字格式！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
+                 other.TextBox_ColunmsCount1.Text = "2"
+                 other.TextBox_ResetTime1.Text = "many"
+                 Assert.Equal("重置時間必須是數字格式！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
+                 Assert.Equal("Arduino 1", Main().Project_Name(0))
+                 Assert.Equal("--", Main().Columns_name(0))
+                 other.TextBox_ResetTime1.Text = "100"
+                 Assert.Equal("套用完成，請記得存檔！", Answer(DialogResult.OK, Sub() other.Button_SetSetting.PerformClick()))
+                 Assert.Equal("Pump", Main().ArduinoNameBox(0).Text)
+                 Assert.Equal({"Pump_Time", "Time_Pump"}, Main().NameBox(0).Items.Cast(Of String)())
+                 Assert.Equal("Pump_Time", Main().NameBox(0).Text)
+                 Assert.Equal(2, Main().Columns_Quantity(0))
+                 Assert.Equal(100, Main().RichText_Reset_Second(0))
 
-                     Start_Board(0, "/dev/ttyUSB0")
-                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 2))
-                     Stop_Board(0)
-                     Dim log As String = Directory.GetFiles(buffer)(0)
-                     Assert.Matches("/Pump_\d{14}\.csv$", log)
-                     Assert.Equal("time,value", Log_Lines(log)(0))
-                 End Sub)
-        Finally
-            Unplug(stub)
-        End Try
+                 Start_Board(0, "/dev/ttyUSB0")
+                 Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 2))
+                 Stop_Board(0)
+                 Dim log As String = Directory.GetFiles(buffer)(0)
+                 Assert.Matches("/Pump_\d{14}\.csv$", log)
+                 Assert.Equal("time,value", Log_Lines(log)(0))
+             End Sub)
     End Sub
 
     <Fact>
