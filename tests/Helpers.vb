@@ -90,7 +90,7 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Runs action and answers the first message box it shows with answer; returns the box's text,
+    ''' Runs action and answers the first message box it shows with reply; returns the box's text,
     ''' or Nothing when no box came.
     ''' </summary>
     Function Answer(reply As DialogResult, action As Action) As String
