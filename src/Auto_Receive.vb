@@ -219,13 +219,14 @@ Public Class Auto_Receive
                     End If
                 End If
             Next
-            ' A non-numeric entry resets the box to "0" and starting continues; Condition_Value is
-            ' not assigned in that case.
+            ' A non-numeric entry resets the box to "0" and refuses the start, so no board runs on
+            ' the value stored before.
             Try
                 MainPage.Condition_Value = TextBox_AutoRun_Condition.Text
             Catch ex As Exception
                 MsgBox("Condition Value must be Number！")
                 TextBox_AutoRun_Condition.Text = "0"
+                Exit Sub
             End Try
 
             ' Encoding 1, 0, -1 for greater, equal, less must match the reverse mapping in

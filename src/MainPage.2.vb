@@ -578,10 +578,19 @@ Partial Public Class MainPage
             ArduinoOnOff(PortNumber) = True
             lock_release_unit(PortNumber)                                          '鎖住設定列，無法更動
             confirm_setting(PortNumber)
-            ConnectionArduino(ComPortBox(PortNumber).Text,
-                              Int(BaudRateBox(PortNumber).Text),
-                              PortNumber
-                              )
+            If ArduinoOnOff(PortNumber) = True Then
+                ConnectionArduino(ComPortBox(PortNumber).Text,
+                                  Int(BaudRateBox(PortNumber).Text),
+                                  PortNumber
+                                  )
+            End If
+            ' confirm_setting and ConnectionArduino clear ArduinoOnOff when a setting or the port
+            ' fails; the start ends there with its message shown and the settings row released.
+            If ArduinoOnOff(PortNumber) = False Then
+                lock_release_unit(PortNumber)
+                StartButton(PortNumber).Enabled = True
+                Exit Sub
+            End If
             New_Start_Point_Used(PortNumber) = False
             AutoClose(PortNumber) = 0
             ' User is one value shared by all eight channels and is reset whenever any channel
@@ -657,6 +666,7 @@ Partial Public Class MainPage
             File_Time_Long(port_number) = Int(FileTimeBox(port_number).Text)
         Catch ex As Exception
             RichText(port_number).Text = "不是有效的檔案時間！"
+            ArduinoOnOff(port_number) = False
             Exit Sub
         End Try
         '檔案命名型態
@@ -679,6 +689,7 @@ Partial Public Class MainPage
             Baud_Rate(port_number) = Int(BaudRateBox(port_number).Text)
         Catch ex As Exception
             RichText(port_number).Text = "不是有效的鮑率！"
+            ArduinoOnOff(port_number) = False
             Exit Sub
         End Try
         '時間轉換

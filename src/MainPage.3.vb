@@ -82,6 +82,9 @@ Partial Public Class MainPage
         Thread.Sleep(delay_time)
         '取第1筆資料
         Recive_Start_Time(ardunio_number) = Now()
+        ' The stamping loops start from this time when the first kept chunk holds no separator.
+        RecivTime_Second = Recive_Start_Time(ardunio_number)
+        RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
         Try
             Received_Data = ReceiveSerialData(ardunio_number)
         Catch ex As Exception
@@ -97,16 +100,15 @@ Partial Public Class MainPage
                 ' entirely.
                 split_str = Received_Data.Split(Crlf_Char_Str)
                 If split_str.Count = 2 Then
-                    ' The reference time used by the time-stamping loops is set only when the
-                    ' first chunk holds a separator. Otherwise those loops start from the default
-                    ' Date and 0.
+                    ' The reference time moves to this chunk when it holds a separator.
+                    ' Otherwise the loops start from the time set just before the read.
                     RecivTime_Second = Now()
                     ' Microseconds at millisecond resolution: 42 ms becomes 42000.
-                    RecivTime_Microsec = Now.Millisecond * 1000
+                    RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     Last_Time_Str = split_str(1).Trim
                 ElseIf split_str.Count > 2 Then
                     RecivTime_Second = Now()
-                    RecivTime_Microsec = Now.Millisecond * 1000
+                    RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     For string_prop = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
                             time_test = time_test & vbCrLf & split_str(string_prop).Trim
@@ -115,7 +117,7 @@ Partial Public Class MainPage
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
                             If Reading_Mode = 0 Then
-                                time_test = ""
+                                time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
                             ElseIf Reading_Mode = 1 Then
                                 time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
                             ElseIf Reading_Mode = 2 Then
@@ -138,14 +140,14 @@ Partial Public Class MainPage
                 split_str = Received_Data.Split(Chr(13))
                 If split_str.Count = 2 Then
                     RecivTime_Second = Now()
-                    RecivTime_Microsec = Now.Millisecond * 1000
+                    RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     ' An empty tail leaves Last_Time_Str unchanged.
                     If split_str(1).Length > 0 Then
                         Last_Time_Str = split_str(1).Trim
                     End If
                 ElseIf split_str.Count > 2 Then
                     RecivTime_Second = Now()
-                    RecivTime_Microsec = Now.Millisecond * 1000
+                    RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     For string_prop = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
                             time_test = time_test & vbCrLf & split_str(string_prop).Trim
@@ -153,11 +155,11 @@ Partial Public Class MainPage
                             'Time_Seq_Type_num = 0: CRLF-Time-seq-Milli
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
-                            If Reading_Mode = 0 Then
-                                time_test = ""
-                            ElseIf Reading_Mode = 1 Then
+                            If Reading_Mode = 10 Then
+                                time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
+                            ElseIf Reading_Mode = 11 Then
                                 time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
-                            ElseIf Reading_Mode = 2 Then
+                            ElseIf Reading_Mode = 12 Then
                                 time_test = time_test & vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, split_str(string_prop).Trim)
                             End If
                         End If
@@ -243,9 +245,9 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     ' Cancellation is checked once per cycle, after the chunk is processed.
-                    ' Leaving here drops the lines still held in buf, up to four chunks.
+                    ' The lines still held in buf, up to four chunks, are written after the loop.
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -289,7 +291,7 @@ Partial Public Class MainPage
                             ' time of the read in which its first fragment arrived, not the read
                             ' that completed it.
                             RecivTime_Second = Now()
-                            RecivTime_Microsec = Now.Millisecond * 1000
+                            RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             ' Several lines arrived in one chunk, so their stamps are spread
@@ -368,7 +370,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -429,7 +431,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -489,7 +491,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -546,7 +548,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -581,7 +583,7 @@ Partial Public Class MainPage
                             End If
                             time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & mini_second & "," & Last_Time_Str & split_str(0).Trim
                             RecivTime_Second = Now()
-                            RecivTime_Microsec = Now.Millisecond * 1000
+                            RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             ' Same even spread of stamps as mode 0 when one chunk holds several
@@ -641,7 +643,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -700,7 +702,7 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
@@ -759,11 +761,19 @@ Partial Public Class MainPage
                 'Check job is quit.
                 If worker.CancellationPending Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit Do
                 End If
                 Thread.Sleep(delay_time)
             Loop
 
+        End If
+        ' A stop leaves the loop with up to four chunks in buf; they are written as a full batch is.
+        If buf <> "" Then
+            If Check_Status_Reuslt = 0 Then
+                WriteData_BW(ardunio_number, buf)
+            ElseIf Check_Status_Reuslt = 1 Then
+                WriteData_ByRunMode_BW(ardunio_number, buf)
+            End If
         End If
     End Sub
 

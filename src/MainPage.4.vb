@@ -9,9 +9,9 @@ Partial Public Class MainPage
     '一般模式寫檔案
     Public Sub WriteData_BW(ByVal ardunio_number As Integer, ByVal TextString As String)
         ' The deadline is start + File_Time_Long seconds × files made so far. Example: 600 s with
-        ' File_Save_Times 3 rotates once Now passes start + 1800 s. Each rotation moves the
-        ' deadline one period only, so after a pause longer than a period, several writes in a row
-        ' each start a new file.
+        ' File_Save_Times 3 rotates once Now passes start + 1800 s. A rotation moves the deadline
+        ' to the end of the period that holds Now, so a pause longer than a period gives one new
+        ' file, not one for each period missed.
         If Now > DateAdd("s", File_Time_Long(ardunio_number) * File_Save_Times(ardunio_number), Recive_Start_Time(ardunio_number)) Then
             ' The finished file is copied before SettingFileName replaces LogPath. In the other
             ' order the new path would be archived.
@@ -24,7 +24,7 @@ Partial Public Class MainPage
             Dim byData() As Byte = New UTF8Encoding(True).GetBytes(Columns_name(ardunio_number)) '編碼baData位元組
             FS.Write(byData, 0, byData.Length)
             FS.Close()
-            File_Save_Times(ardunio_number) += 1
+            File_Save_Times(ardunio_number) = Math.Floor(DateDiff("s", Recive_Start_Time(ardunio_number), Now) / Math.Max(File_Time_Long(ardunio_number), 1)) + 1
         End If
         Try
             ' Append mode; a failed write drops this text silently.
@@ -329,7 +329,7 @@ Partial Public Class MainPage
                         ' "2\r34\r5" give records "12" and "34", and the new tail is "5".
                         If ReadText_Split.Count = 2 Then
                             result_text = vbCrLf & checking_value & ReadText_Split(0).Trim
-                            checking_value = ReadText_Split(1)
+                            checking_value = ReadText_Split(1).Trim
                         ElseIf ReadText_Split.Count > 2 Then
                             result_text = vbCrLf & checking_value & ReadText_Split(0).Trim
                             For i As Integer = 1 To ReadText_Split.Count - 2
@@ -344,20 +344,20 @@ Partial Public Class MainPage
                         ' A piece CSng cannot parse jumps to the empty Catch, so the switch keeps
                         ' its previous value.
                         Try
-                            If By_Average Then
+                            If By_Average And ReadText_Split.Count > 2 Then
                                 ' Piece 0 and the tail are left out of the average, so only
                                 ' records complete within this read count. Example: pieces
                                 ' "x","2","4","y" average to 3.
                                 For i As Integer = 1 To ReadText_Split.Count - 2
                                     Temp_Average += CSng(ReadText_Split(i).Trim)
                                 Next
-                                ' With exactly two pieces the loop adds nothing, so this is 0 / 0,
-                                ' which gives NaN for Double. Every comparison with NaN is false,
-                                ' so the switch turns False.
                                 Temp_Condition_Number = Temp_Average / (ReadText_Split.Count - 2)
+                            ElseIf ReadText_Split.Count = 2 Then
+                                ' Two pieces hold one complete record, the carried tail and piece
+                                ' 0, which result_text holds; it stands for the average as well.
+                                Temp_Condition_Number = CSng(result_text.Trim)
                             Else
-                                ' Uses the last complete piece. With two pieces that is piece 0
-                                ' alone, without the tail carried from the previous read.
+                                ' Uses the last complete piece.
                                 Temp_Condition_Number = CSng(ReadText_Split(ReadText_Split.Count - 2).Trim)
                             End If
 
@@ -428,11 +428,13 @@ Partial Public Class MainPage
                         Temp_Average = 0
 
                         Try
-                            If By_Average Then
+                            If By_Average And ReadText_Split.Count > 2 Then
                                 For i As Integer = 1 To ReadText_Split.Count - 2
                                     Temp_Average += CSng(ReadText_Split(i).Trim)
                                 Next
                                 Temp_Condition_Number = Temp_Average / (ReadText_Split.Count - 2)
+                            ElseIf ReadText_Split.Count = 2 Then
+                                Temp_Condition_Number = CSng(result_text.Trim)
                             Else
                                 Temp_Condition_Number = CSng(ReadText_Split(ReadText_Split.Count - 2).Trim)
                             End If

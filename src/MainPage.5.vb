@@ -80,8 +80,10 @@ Partial Public Class MainPage
         Thread.Sleep(cycletime)
 
         ' Set after the discarding read and one cycle of waiting, just before the first read whose
-        ' text is kept.
+        ' text is kept. The stamps start from it when the first read holds no separator.
         Recive_Start_Time(ardunio_number) = Now()
+        pre_text_Date = Recive_Start_Time(ardunio_number)
+        pre_text_Milli = pre_text_Date.Millisecond * 1000
 
         Try
             recive_text = ReceiveSerialData(ardunio_number)
@@ -112,17 +114,17 @@ Partial Public Class MainPage
                     pre_text_Date = Now()
                     ' Scaling by 1000 matches the six-digit fraction printed in stamps, though the
                     ' resolution stays one millisecond.
-                    pre_text_Milli = Now.Millisecond * 1000
+                    pre_text_Milli = pre_text_Date.Millisecond * 1000
                     pre_text = receive_textArray(1).Trim()
                 ElseIf receive_textArray.Count > 2 Then
                     pre_text_Date = Now()
-                    pre_text_Milli = Now.Millisecond * 1000
+                    pre_text_Milli = pre_text_Date.Millisecond * 1000
                     For intcount As Integer = 1 To receive_textArray.Count - 2
                         If Transfer_Time = False Then
                             dialog_text &= vbCrLf & receive_textArray(intcount).Trim()
                         ElseIf Transfer_Time = True Then
                             If type = 0 Then
-                                dialog_text = ""
+                                dialog_text &= vbCrLf & pre_text_Date.ToString("yyyy/MM/dd HH:mm:ss") & "." & pre_text_Milli.ToString("000000") & "," & receive_textArray(intcount).Trim()
                             ElseIf type = 1 Then
                                 dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
                             ElseIf type = 2 Then
@@ -146,23 +148,23 @@ Partial Public Class MainPage
                 receive_textArray = recive_text.Split(vbCrLf)
                 If receive_textArray.Count = 2 Then
                     pre_text_Date = Now()
-                    pre_text_Milli = Now.Millisecond * 1000
+                    pre_text_Milli = pre_text_Date.Millisecond * 1000
                     If receive_textArray(1).Length > 0 Then
                         ' The first read's tail starts the carry-over used by the loops below.
                         pre_text = receive_textArray(1).Trim()
                     End If
                 ElseIf receive_textArray.Count > 2 Then
                     pre_text_Date = Now()
-                    pre_text_Milli = Now.Millisecond * 1000
+                    pre_text_Milli = pre_text_Date.Millisecond * 1000
                     For intcount As Integer = 1 To receive_textArray.Count - 2
                         If Transfer_Time = False Then
                             dialog_text &= vbCrLf & receive_textArray(intcount).Trim()
                         ElseIf Transfer_Time = True Then
-                            If type = 0 Then
-                                dialog_text = ""
-                            ElseIf type = 1 Then
+                            If type = 10 Then
+                                dialog_text &= vbCrLf & pre_text_Date.ToString("yyyy/MM/dd HH:mm:ss") & "." & pre_text_Milli.ToString("000000") & "," & receive_textArray(intcount).Trim()
+                            ElseIf type = 11 Then
                                 dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
-                            ElseIf type = 2 Then
+                            ElseIf type = 12 Then
                                 dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, receive_textArray(intcount).Trim())
                             End If
                         End If
@@ -262,7 +264,7 @@ Partial Public Class MainPage
                 ' cleared, so this is the only way the loop ends.
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -317,7 +319,7 @@ Partial Public Class MainPage
                             pre_text_Date = Now()
                             ' The new tail is dated from this read, since its first fragment has
                             ' just arrived.
-                            pre_text_Milli = Now.Millisecond * 1000
+                            pre_text_Milli = pre_text_Date.Millisecond * 1000
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
                             Dim nowMilli As Integer = Now.Millisecond * 1000
@@ -385,7 +387,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -423,7 +425,7 @@ Partial Public Class MainPage
                         pre_text &= receive_textArray(0).Trim()
                     Else
                         If receive_textArray.Count = 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0)).Trim()
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
                             dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
@@ -451,7 +453,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -517,7 +519,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -585,7 +587,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -634,7 +636,7 @@ Partial Public Class MainPage
                             End If
                             dialog_text &= vbCrLf & pre_text_Date.ToString("yyyy/MM/dd HH:mm:ss") & "." & strMilli & "," & pre_text & receive_textArray(0).Trim()
                             pre_text_Date = Now()
-                            pre_text_Milli = Now.Millisecond * 1000
+                            pre_text_Milli = pre_text_Date.Millisecond * 1000
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
                             Dim nowMilli As Integer = Now.Millisecond * 1000
@@ -686,7 +688,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -752,7 +754,7 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
@@ -818,13 +820,17 @@ Partial Public Class MainPage
 
                 If worker.CancellationPending = True Then
                     e.Cancel = True
-                    Exit Sub
+                    Exit While
                 End If
 
                 Thread.Sleep(cycletime)
             End While
         End If
-
+        ' A stop leaves the loop with up to four reports in full_text; they go to the file while
+        ' logging.
+        If int_countData = 0 And full_text <> "" Then
+            WriteData_ByRunMode_BW(ardunio_number, full_text)
+        End If
     End Sub
 
 End Class

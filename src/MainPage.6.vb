@@ -167,6 +167,9 @@ Partial Public Class MainPage
                         fs1.Write(info, 0, info.Length)
                         fs1.Close()
                         status_change = 1
+                        If Run_Status_now(arduino_index) = 5 Or Run_Status_now(arduino_index) = 6 Then
+                            Check_Point_Time(arduino_index) = DateAdd("s", Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index)), 3, RunModeStatus(arduino_index, Run_Step(arduino_index)).Length - 2)), Now())
+                        End If
                     End If
                 End If
             Else
@@ -218,7 +221,7 @@ Partial Public Class MainPage
                     ' UInt32.MaxValue, since every counter value passes that test.
                     If Start_Time_Point(Port) >= Int(ArrTest(0)) Then
                         A_start_time(Port) = Now()
-                        Start_Millis(Port) = Now().Millisecond
+                        Start_Millis(Port) = A_start_time(Port).Millisecond
                         ' Int floors the text. A non-numeric or negative first field throws here
                         ' and ends in the Catch.
                         Start_Time_Point(Port) = Int(ArrTest(0))
@@ -296,7 +299,7 @@ Partial Public Class MainPage
                     If Start_Time_Point(Port) >= Int(ArrTest(0)) Then
                         A_start_time(Port) = Now()
                         ' In this mode Start_Millis holds microseconds, so 250 ms becomes 250000.
-                        Start_Millis(Port) = Now().Millisecond * 1000
+                        Start_Millis(Port) = A_start_time(Port).Millisecond * 1000
                         Start_Time_Point(Port) = Int(ArrTest(0))
                         New_Start_Point_Used(Port) = True
                     End If
@@ -435,10 +438,11 @@ Partial Public Class MainPage
         Progress_Change(0, e.ProgressPercentage)
     End Sub
     Private Sub BW_ReciveData1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData1.RunWorkerCompleted
-        ' Only a cancelled worker runs Run_Worker_Completed. An error or a normal finish skips
-        ' that cleanup.
+        ' A cancelled worker, or one that failed with its message shown, runs
+        ' Run_Worker_Completed. A normal finish skips that cleanup.
         If e.Error IsNot Nothing Then
-
+            RichText(0).Text = e.Error.Message
+            Run_Worker_Completed(0)
         ElseIf e.Cancelled Then
             Run_Worker_Completed(0)
         End If
@@ -460,7 +464,8 @@ Partial Public Class MainPage
     End Sub
     Private Sub BW_ReciveData2_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData2.RunWorkerCompleted
         If e.Error IsNot Nothing Then
-
+            RichText(1).Text = e.Error.Message
+            Run_Worker_Completed(1)
         ElseIf e.Cancelled Then
             Run_Worker_Completed(1)
         End If

@@ -10,6 +10,8 @@ Partial Public Class MainPage
         ' DoWork uses.
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(2).Text = e.Error.Message
+            Run_Worker_Completed(2)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(2)
@@ -36,10 +38,12 @@ Partial Public Class MainPage
     End Sub
 
     Private Sub BW_ReciveData4_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData4.RunWorkerCompleted
-        ' Only a cancelled run calls Run_Worker_Completed. A run that ends by returning, or by an
-        ' exception, leaves the channel state as it is here.
+        ' A cancelled run, or one that failed with its message shown, calls Run_Worker_Completed. A
+        ' run that ends by returning leaves the channel state as it is here.
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(3).Text = e.Error.Message
+            Run_Worker_Completed(3)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(3)
@@ -64,6 +68,8 @@ Partial Public Class MainPage
     Private Sub BW_ReciveData5_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData5.RunWorkerCompleted
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(4).Text = e.Error.Message
+            Run_Worker_Completed(4)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(4)
@@ -88,6 +94,8 @@ Partial Public Class MainPage
     Private Sub BW_ReciveData6_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData6.RunWorkerCompleted
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(5).Text = e.Error.Message
+            Run_Worker_Completed(5)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(5)
@@ -112,6 +120,8 @@ Partial Public Class MainPage
     Private Sub BW_ReciveData7_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData7.RunWorkerCompleted
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(6).Text = e.Error.Message
+            Run_Worker_Completed(6)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(6)
@@ -136,6 +146,8 @@ Partial Public Class MainPage
     Private Sub BW_ReciveData8_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData8.RunWorkerCompleted
         If Not (e.Error Is Nothing) Then
             'An error happened.
+            RichText(7).Text = e.Error.Message
+            Run_Worker_Completed(7)
         ElseIf e.Cancelled = True Then
             'Return Worker State
             Run_Worker_Completed(7)

@@ -128,8 +128,13 @@ Partial Public Class MainPage
 
     Private Sub Button_Send_1_Click(sender As Object, e As EventArgs) Handles Button_Send_1.Click
         ' Always sends to the first board only; WriteLine appends the port's NewLine to the text.
-        ArduinoPort(0).WriteLine(TextBox_Send_1.Text)
-        TextBox_Send_1.Text = ""
+        ' A port that is not open keeps the text and shows why in the first board's box.
+        Try
+            ArduinoPort(0).WriteLine(TextBox_Send_1.Text)
+            TextBox_Send_1.Text = ""
+        Catch ex As Exception
+            RichText(0).Text = ex.Message
+        End Try
     End Sub
     Public Sub Search_ComPort()
         Dim name_i As Integer = 0
@@ -243,6 +248,9 @@ Partial Public Class MainPage
             ArduinoPort(ArduinoName).ReadTimeout = 10000                          ' 讀秒逾時為10000毫秒
             ArduinoPort(ArduinoName).Open()
         Catch ex As Exception
+            ' A port that does not open is shown, and On_Off_Connection ends the start.
+            RichText(ArduinoName).Text = ex.Message
+            ArduinoOnOff(ArduinoName) = False
         End Try
     End Sub
 
@@ -411,10 +419,11 @@ Partial Public Class MainPage
         Dim del_time As DateTime
         For i As Integer = 0 To 7
             del_time = DateAdd("d", -1 * del_days(i), Now())
-            If auto_del_switch(i) Then
+            If auto_del_switch(i) And Project_Name(i) <> "" Then
                 ff.Clear()
                 ' Every entry in the buffer folder whose name contains the project name is
-                ' collected, so two projects whose names overlap both act on the same files.
+                ' collected, so two projects whose names overlap both act on the same files. An
+                ' empty name would match every entry, so such a board deletes nothing.
                 For Each delete_path As String In IO.Directory.GetFileSystemEntries(File_Save_Path & "\", "*" & Project_Name(i) & "*")
                     ff.Add(delete_path)
                 Next

@@ -9,9 +9,9 @@ Public Class Password
 
         If Now > MainPage.password_error_time Then
 
-            ' Expected input is the fixed phrase followed by the current 24-hour time as HHmm, so
-            ' at 14:07 it ends in "1407".
-            If text_Password = "u fu3d04b4tj " & Now.ToString("HHmm") Then
+            ' Expected input is the phrase of the program's configuration file followed by the
+            ' current 24-hour time as HHmm, so at 14:07 it ends in "1407".
+            If text_Password = Configuration.ConfigurationManager.OpenExeConfiguration(GetType(Password).Assembly.Location).AppSettings.Settings("AdministratorPhrase").Value & Now.ToString("HHmm") Then
                 MainPage.User = 1
                 MainPage.Button_ComPortSearch.Enabled = True
                 MainPage.Button_RunModeSetting.Enabled = True

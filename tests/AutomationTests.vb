@@ -24,11 +24,25 @@ Public Class AutomationTests
                      Main().TextVbcrlfBox(0).Text = ""
                      Main().TextVbcrlfBox(1).Text = ""
                      auto.ComboBox_AutoRun_Condition.SelectedItem = "大於"
-                     auto.TextBox_AutoRun_Condition.Text = "5"
                      auto.TextBox_AutoSave_Path.Text = auto_path
                      For Each project As CheckBox In {auto.CheckBox_Project1, auto.CheckBox_Project2, auto.CheckBox_Project3, auto.CheckBox_Project4, auto.CheckBox_Project5, auto.CheckBox_Project6, auto.CheckBox_Project7, auto.CheckBox_Project8}
                          project.Checked = project Is auto.CheckBox_Project2
                      Next
+                     auto.TextBox_AutoRun_Condition.Text = "five"
+                     Assert.Equal("Condition Value must be Number！", Answer(DialogResult.OK, Sub() auto.Button_AutoRun_Start.PerformClick()))
+                     Assert.Equal("啟動", auto.Button_AutoRun_Start.Text)
+                     Assert.Equal("0", auto.TextBox_AutoRun_Condition.Text)
+                     auto.TextBox_AutoRun_Condition.Text = "5"
+
+                     ' A trigger board whose file length is no number does not start.
+                     Main().FileTimeBox(0).Text = "x"
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.Equal("不是有效的檔案時間！", Main().RichText(0).Text)
+                     Assert.Equal("開始", Main().StartButton(0).Text)
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Main().StartButton(1).Text = "開始"))
+                     Main().FileTimeBox(0).Text = "60"
+
                      auto.Button_AutoRun_Start.PerformClick()
                      Assert.Equal("停止", auto.Button_AutoRun_Start.Text)
                      Assert.True(Wait(Function() Directory.GetFiles(auto_path).Length > 0, 15))
@@ -40,6 +54,52 @@ Public Class AutomationTests
                      auto.Button_AutoRun_Start.PerformClick()
                      Assert.True(Wait(Function() Main().StartButton(0).Text = "開始" And Main().StartButton(1).Text = "開始"))
                      Assert.False(Main().ArduinoPort(0).IsOpen Or Main().ArduinoPort(1).IsOpen)
+                 End Sub)
+        Finally
+            Unplug(trigger)
+            Unplug(recorder)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The trigger, always 9, is averaged; the recorder writes "7" and "8" at once, so its first
+    ''' read logs "8" first, and a stop keeps the lines still waiting for their batch write.
+    ''' </summary>
+    <Theory>
+    <InlineData("", "7\\r8")>
+    <InlineData("#", "7#8#")>
+    Sub Auto_Receive_Averages_The_Trigger_And_Logs_From_The_First_Read_To_The_Stop(line_end As String, value As String)
+        Dim trigger As Process = Board("/dev/ttyUSB0", "9")
+        Dim recorder As Process = Board("/dev/ttyUSB1", value)
+        Try
+            OnUi(Sub()
+                     Start()
+                     Dim buffer As String = Save_Paths()
+                     Dim auto_path As String = New_Folder()
+                     Main().ComPortBox(0).SelectedItem = "/dev/ttyUSB0"
+                     Main().ComPortBox(1).SelectedItem = "/dev/ttyUSB1"
+                     Main().TextVbcrlfBox(0).Text = ""
+                     Main().TextVbcrlfBox(1).Text = line_end
+                     Main().TimeBox(1).SelectedItem = "Yes"
+                     Main().TimeType(1).SelectedItem = "自動添加"
+                     Main().CheckBox_Display_Mode.Checked = False
+                     Main().Button_Auto_Receive.PerformClick()
+                     Dim auto = ArduinoReciveTool.My.MyProject.Forms.Auto_Receive
+                     auto.ComboBox_Auto_By_Project.SelectedItem = "Arduino 1"
+                     auto.TextBox_AutoRun_Condition.Text = "5"
+                     auto.CheckBox_AutoRun_Condition.Checked = True
+                     auto.TextBox_AutoSave_Path.Text = auto_path
+                     For Each project As CheckBox In {auto.CheckBox_Project1, auto.CheckBox_Project2, auto.CheckBox_Project3, auto.CheckBox_Project4, auto.CheckBox_Project5, auto.CheckBox_Project6, auto.CheckBox_Project7, auto.CheckBox_Project8}
+                         project.Checked = project Is auto.CheckBox_Project2
+                     Next
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6 AndAlso Main().RichText(1).Lines.Length > Log_Lines(Directory.GetFiles(buffer)(0)).Length))
+                     auto.Button_AutoRun_Start.PerformClick()
+                     Assert.True(Wait(Function() Main().StartButton(0).Text = "開始" And Main().StartButton(1).Text = "開始"))
+
+                     Dim copied As String() = Log_Lines(Directory.GetFiles(auto_path).Single())
+                     Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d:\d\d\.\d{6},8$", copied(1))
+                     Assert.Equal(Main().RichText(1).Lines.Skip(1), copied.Skip(1))
                  End Sub)
         Finally
             Unplug(trigger)
@@ -82,6 +142,12 @@ Public Class AutomationTests
                  File.SetLastWriteTime(other, Now.AddDays(-6))
                  Main().Auto_Delete(0).Checked = True
                  Main().Auto_Delete_Days(0).Text = "5"
+                 ' A board without a project name deletes nothing.
+                 Main().Button_OtherSetting.PerformClick()
+                 ArduinoReciveTool.My.MyProject.Forms.OtherSetting.TextBox_Name3.Text = ""
+                 Answer(DialogResult.OK, Sub() ArduinoReciveTool.My.MyProject.Forms.OtherSetting.Button_SetSetting.PerformClick())
+                 Main().Auto_Delete(2).Checked = True
+                 Main().Auto_Delete_Days(2).Text = "5"
                  GetType(ArduinoReciveTool.MainPage).GetMethod("Timer_AutoDelete_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main(), {Main().Timer_AutoDelete, EventArgs.Empty})
                  Assert.True(Wait(Function() Not File.Exists(old) And Not Main().BW_Auto_Delete.IsBusy))
                  Assert.True(File.Exists(recent))

@@ -113,6 +113,7 @@ Module Helpers
 
     ''' <summary>
     ''' Starts the stand-in board from stubs/ at link with the given arguments; Unplug ends it.
+    ''' The arguments are split as a shell splits them, so a backslash is written twice.
     ''' </summary>
     Function Board(link As String, ParamArray args() As String) As Process
         Dim script As String = Path.Combine(Stubs, "board")

@@ -8,12 +8,16 @@ Public Class ReceiveTests
                  Start()
                  Dim archive As String = New_Folder()
                  Dim buffer As String = Save_Paths(archive)
+                 Main().CheckBox_Display_Mode.Checked = False
                  Start_Board(0, "/dev/ttyUSB0")
                  Assert.Equal("停止", Main().StartButton(0).Text)
                  Assert.False(Main().ComPortBox(0).Enabled)
                  Assert.True(Wait(Function() Main().RichText(0).Text.Contains("33")))
                  Assert.True(Wait(Function() Directory.GetFiles(buffer).Length = 1 AndAlso Log_Lines(Directory.GetFiles(buffer)(0)).Length > 6))
+                 ' Stopped while shown lines wait for their batch write: the file still gets them.
+                 Assert.True(Wait(Function() Main().RichText(0).Lines.Length > Log_Lines(Directory.GetFiles(buffer)(0)).Length))
                  Stop_Board(0)
+                 Assert.Equal(Main().RichText(0).Lines.Skip(1), Log_Lines(Directory.GetFiles(buffer)(0)).Skip(1))
                  Assert.False(Main().ArduinoPort(0).IsOpen)
                  Assert.True(Main().ComPortBox(0).Enabled)
 
@@ -29,13 +33,31 @@ Public Class ReceiveTests
     End Sub
 
     <Fact>
-    Sub Start_Without_A_Port_Is_Refused()
-        OnUi(Sub()
-                 Start()
-                 Main().StartButton(2).PerformClick()
-                 Assert.Equal("尚未指定 Com Port！", Main().RichText(2).Text)
-                 Assert.Equal("開始", Main().StartButton(2).Text)
-             End Sub)
+    Sub Start_Without_A_Port_Or_With_A_Port_Or_Folder_That_Fails_Is_Refused()
+        Dim unplugged As Process = Board("/dev/ttyUSB3", "1")
+        Try
+            With_Board("/dev/ttyUSB0", {"1"}, Sub()
+                     Start()
+                     Main().StartButton(2).PerformClick()
+                     Assert.Equal("尚未指定 Com Port！", Main().RichText(2).Text)
+                     Assert.Equal("開始", Main().StartButton(2).Text)
+
+                     Unplug(unplugged)
+                     Start_Board(2, "/dev/ttyUSB3")
+                     Assert.Equal("開始", Main().StartButton(2).Text)
+                     Assert.True(Main().ComPortBox(2).Enabled)
+                     Assert.DoesNotContain("通訊鮑率", Main().RichText(2).Text)
+                     Assert.NotEqual("", Main().RichText(2).Text)
+
+                     Main().TextBox_BufferPath.Text = Path.Combine(New_Folder(), "missing")
+                     Start_Board(2, "/dev/ttyUSB0")
+                     Assert.True(Wait(Function() Main().StartButton(2).Text = "開始"))
+                     Assert.Contains("missing", Main().RichText(2).Text)
+                     Assert.False(Main().ArduinoPort(2).IsOpen)
+                 End Sub)
+        Finally
+            If Not unplugged.HasExited Then Unplug(unplugged)
+        End Try
     End Sub
 
     <Fact>
@@ -98,18 +120,22 @@ Public Class ReceiveTests
              End Sub)
     End Sub
 
-    <Fact>
-    Sub Arrival_Time_Stamps_Each_Line_In_Order()
-        With_Board("/dev/ttyUSB0", {"5"}, Sub()
+    ''' <summary>The board writes "a" and "b" at once; the first read's "b" comes first.</summary>
+    <Theory>
+    <InlineData("#", "a#b#")>
+    <InlineData("", "a\\rb")>
+    Sub Arrival_Time_Stamps_Each_Line_In_Order_From_The_First_Read_On(line_end As String, value As String)
+        With_Board("/dev/ttyUSB0", {value}, Sub()
                  Start()
                  Dim buffer As String = Save_Paths()
                  Main().TimeBox(0).SelectedItem = "Yes"
                  Main().TimeType(0).SelectedItem = "自動添加"
-                 Start_Board(0, "/dev/ttyUSB0")
+                 Start_Board(0, "/dev/ttyUSB0", line_end)
                  Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 8))
                  Stop_Board(0)
                  Dim lines = Stamped(Directory.GetFiles(buffer)(0))
-                 Assert.All(lines, Sub(line) Assert.Equal("5", line.Item2))
+                 Assert.Equal("b", lines(0).Item2)
+                 Assert.All(lines, Sub(line) Assert.Contains(line.Item2, {"a", "b"}))
                  Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
                  For i As Integer = 1 To lines.Count - 1
                      Assert.True(lines(i).Item1 >= lines(i - 1).Item1)
@@ -122,8 +148,11 @@ Public Class ReceiveTests
         With_Board("/dev/ttyUSB0", {"1"}, Sub()
                  Start()
                  Save_Paths()
-                 Start_Board(0, "/dev/ttyUSB0")
                  Main().TextBox_Send_1.Text = "LED ON"
+                 Main().Button_Send_1.PerformClick()
+                 Assert.Equal("LED ON", Main().TextBox_Send_1.Text)
+                 Assert.NotEqual("", Main().RichText(0).Text)
+                 Start_Board(0, "/dev/ttyUSB0")
                  Main().Button_Send_1.PerformClick()
                  Assert.Equal("", Main().TextBox_Send_1.Text)
                  Assert.True(Wait(Function() File.Exists("/tmp/ttyUSB0.sent") AndAlso File.ReadAllText("/tmp/ttyUSB0.sent") = "LED ON" & vbLf, 5))

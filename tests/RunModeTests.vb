@@ -34,18 +34,22 @@ Public Class RunModeTests
              End Sub)
     End Sub
 
+    ''' <summary>The wait after a new-file step counts its own seconds too.</summary>
     <Fact>
     Sub A_Wait_Step_Counts_Down_And_Writes_Nothing()
         With_Board("/dev/ttyUSB0", {"1", "2", "3"}, Sub()
                  Start()
                  Dim buffer As String = Save_Paths()
-                 Set_Steps(0, "5:1", "6:3", "2").Button_Apply.PerformClick()
+                 Set_Steps(0, "5:1", "6:1", "4", "6:3", "2").Button_Apply.PerformClick()
                  Start_Board(0, "/dev/ttyUSB0")
                  Assert.True(Wait(Function() Main().RichText(0).Text.StartsWith("等待中")))
-                 Dim size As Long = New FileInfo(Directory.GetFiles(buffer)(0)).Length
+                 Assert.True(Wait(Function() Directory.GetFiles(buffer).Length = 2))
+                 Dim log As String = Directory.GetFiles(buffer).Max()
+                 Dim size As Long = New FileInfo(log).Length
                  Pump(1.5)
                  Assert.StartsWith("等待中", Main().RichText(0).Text)
-                 Assert.Equal(size, New FileInfo(Directory.GetFiles(buffer)(0)).Length)
+                 Assert.Equal("停止", Main().StartButton(0).Text)
+                 Assert.Equal(size, New FileInfo(log).Length)
                  Assert.True(Wait(Function() Main().StartButton(0).Text = "開始", 10))
              End Sub)
     End Sub
