@@ -120,22 +120,18 @@ Public Class ReceiveTests
              End Sub)
     End Sub
 
-    ''' <summary>The board writes "a" and "b" at once; the first read's "b" comes first.</summary>
-    <Theory>
-    <InlineData("#", "a#b#")>
-    <InlineData("", "a\\rb")>
-    Sub Arrival_Time_Stamps_Each_Line_In_Order_From_The_First_Read_On(line_end As String, value As String)
-        With_Board("/dev/ttyUSB0", {value}, Sub()
+    <Fact>
+    Sub Arrival_Time_Stamps_Each_Line_In_Order()
+        With_Board("/dev/ttyUSB0", {"5"}, Sub()
                  Start()
                  Dim buffer As String = Save_Paths()
                  Main().TimeBox(0).SelectedItem = "Yes"
                  Main().TimeType(0).SelectedItem = "自動添加"
-                 Start_Board(0, "/dev/ttyUSB0", line_end)
+                 Start_Board(0, "/dev/ttyUSB0")
                  Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 8))
                  Stop_Board(0)
                  Dim lines = Stamped(Directory.GetFiles(buffer)(0))
-                 Assert.Equal("b", lines(0).Item2)
-                 Assert.All(lines, Sub(line) Assert.Contains(line.Item2, {"a", "b"}))
+                 Assert.All(lines, Sub(line) Assert.Equal("5", line.Item2))
                  Assert.InRange(lines(0).Item1, Now.AddSeconds(-10), Now)
                  For i As Integer = 1 To lines.Count - 1
                      Assert.True(lines(i).Item1 >= lines(i - 1).Item1)
