@@ -144,10 +144,11 @@ Public Class ReceiveTests
         With_Board("/dev/ttyUSB0", {"1"}, Sub()
                  Start()
                  Save_Paths()
+                 Dim shown As String = Main().RichText(0).Text
                  Main().TextBox_Send_1.Text = "LED ON"
                  Main().Button_Send_1.PerformClick()
                  Assert.Equal("LED ON", Main().TextBox_Send_1.Text)
-                 Assert.NotEqual("", Main().RichText(0).Text)
+                 Assert.NotEqual(shown, Main().RichText(0).Text)
                  Start_Board(0, "/dev/ttyUSB0")
                  Main().Button_Send_1.PerformClick()
                  Assert.Equal("", Main().TextBox_Send_1.Text)
