@@ -24,6 +24,7 @@ Partial Class MainPage
     Public Auto_Receive_Path As String
     Private Auto_Receive_Switch As Boolean
 
+    'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents Label_Arduino1 As Label

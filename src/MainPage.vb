@@ -5,6 +5,7 @@ Imports System.Text
 Imports System.Threading
 
 Partial Public Class MainPage
+#Region "宣言"
     ''' <summary>
     ''' Arrays sized (15) hold 16 entries for port names; arrays sized (7) hold one entry for each
     ''' of the eight boards, indexes 0 to 7.
@@ -64,6 +65,7 @@ Partial Public Class MainPage
     Public Run_Status_now(7) As Integer
     Public Run_Step(7) As Integer
     Public recive_start_mode(7) As Integer
+#End Region
 
     Public Sub New()
         InitializeComponent()

@@ -3,8 +3,6 @@ Imports System.ComponentModel
 Partial Public Class MainPage
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Private Sub BW_ReciveData3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BW_ReciveData3.RunWorkerCompleted
         ' Channel index 2 belongs to worker 3, and the index passed here must match the one its
         ' DoWork uses.

@@ -1,4 +1,0 @@
-Partial Class MainPage
-    Inherits System.Windows.Forms.Form
-
-End Class
