@@ -5,12 +5,12 @@ Partial Public Class MainPage
     Inherits Form
 
     ''' <summary>
-    ''' DoWork body for one port, selected by ardunio_number as the index into every per-port array.
+    ''' DoWork body for one port, selected by arduino_number as the index into every per-port array.
     ''' It polls the port, splits text into lines, carries the unfinished last piece into the next
     ''' read, reports each batch of lines, and writes them to the log while auto receive is on. It
     ''' runs until cancellation is requested.
     ''' </summary>
-    Public Sub Recive_Data_AutoReceive(ardunio_number As Integer, worker As BackgroundWorker, e As DoWorkEventArgs)
+    Public Sub Recive_Data_AutoReceive(arduino_number As Integer, worker As BackgroundWorker, e As DoWorkEventArgs)
         Dim full_text As String = ""
         ' intNumberCount counts reports in the current batch, and a batch is written when it
         ' reaches intUpDateStr. cycletime is the sleep between reads in milliseconds, so
@@ -22,9 +22,9 @@ Partial Public Class MainPage
         Dim receive_textArray As String()
         ' Settings are copied into locals once, so changes to these arrays while the worker runs
         ' take effect only on the next start.
-        Dim CrpLf_Str As String = Crlf_Char(ardunio_number)
-        Dim Transfer_Time As Boolean = Transfer_Time_Seq(ardunio_number)
-        Dim Time_Type As Integer = Time_Seq_Type(ardunio_number)
+        Dim Crlf_Char_Str As String = Crlf_Char(arduino_number)
+        Dim Transfer_Time As Boolean = Transfer_Time_Seq(arduino_number)
+        Dim Time_Type As Integer = Time_Seq_Type(arduino_number)
         Dim pre_text As String
         Dim pre_text_Date As Date
         Dim pre_text_Milli As Integer
@@ -32,13 +32,13 @@ Partial Public Class MainPage
         Dim type As Integer
 
         Thread.Sleep(1000)
-        Debug.Print("port:" & ardunio_number & " start recive!")
+        Debug.Print("port:" & arduino_number & " start recive!")
 
         ' A non-empty Crlf_Char selects the separator group (types 0, 1, 2, 5), and an empty one
         ' selects CR splitting (types 10, 11, 12, 15). Types 5 and 15 add no stamp, 0 and 10 stamp
         ' with the PC arrival time, 1 and 11 use Add_TimeSerial_By_Millis_BW, and 2 and 12 use
         ' Add_TimeSerial_By_Micros_BW.
-        If Not CrpLf_Str = "" Then
+        If Not Crlf_Char_Str = "" Then
             If Transfer_Time = False Then
                 type = 5
             Else
@@ -69,7 +69,7 @@ Partial Public Class MainPage
         Dim int_countData As Integer
 
         Try
-            recive_text = ReceiveSerialData(ardunio_number)
+            recive_text = ReceiveSerialData(arduino_number)
         Catch ex As Exception
             recive_text = ""
         End Try
@@ -81,12 +81,12 @@ Partial Public Class MainPage
 
         ' Set after the discarding read and one cycle of waiting, just before the first read whose
         ' text is kept. The stamps start from it when the first read holds no separator.
-        Recive_Start_Time(ardunio_number) = Now()
-        pre_text_Date = Recive_Start_Time(ardunio_number)
+        Recive_Start_Time(arduino_number) = Now()
+        pre_text_Date = Recive_Start_Time(arduino_number)
         pre_text_Milli = pre_text_Date.Millisecond * 1000
 
         Try
-            recive_text = ReceiveSerialData(ardunio_number)
+            recive_text = ReceiveSerialData(arduino_number)
         Catch ex As Exception
             recive_text = ""
         End Try
@@ -94,7 +94,7 @@ Partial Public Class MainPage
         ' If the switch is already on, a new file is opened at once and logging starts in state 0.
         ' Otherwise state 7 waits for the switch.
         If Auto_Receive_Switch = True Then
-            Auto_Receive_create_new_file(ardunio_number)
+            Auto_Receive_create_new_file(arduino_number)
             int_countData = 0
         Else
             int_countData = 7
@@ -107,9 +107,9 @@ Partial Public Class MainPage
             ' both, the text before the first separator may be the end of a line already under
             ' way, so the loops start at index 1 and piece 0 is never shown or written.
             If type <= 9 Then
-                ' CrpLf_Str is narrowed to a single Char here, so only its first character acts as
+                ' Crlf_Char_Str is narrowed to a single Char here, so only its first character acts as
                 ' the separator.
-                receive_textArray = recive_text.Split(CrpLf_Str)
+                receive_textArray = recive_text.Split(Crlf_Char_Str)
                 If receive_textArray.Count = 2 Then
                     pre_text_Date = Now()
                     ' Scaling by 1000 matches the six-digit fraction printed in stamps, though the
@@ -126,19 +126,19 @@ Partial Public Class MainPage
                             If type = 0 Then
                                 dialog_text &= vbCrLf & pre_text_Date.ToString("yyyy/MM/dd HH:mm:ss") & "." & pre_text_Milli.ToString("000000") & "," & receive_textArray(intcount).Trim()
                             ElseIf type = 1 Then
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, receive_textArray(intcount).Trim())
                             ElseIf type = 2 Then
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, receive_textArray(intcount).Trim())
                             End If
                         End If
                     Next
                     pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
-                    report_text(ardunio_number) = dialog_text
+                    report_text(arduino_number) = dialog_text
                     worker.ReportProgress(int_countData)
                     If int_countData = 0 Then
                         ' Lines from the first read are written directly rather than batched in
                         ' full_text.
-                        WriteData_ByRunMode_BW(ardunio_number, dialog_text)
+                        WriteData_ByRunMode_BW(arduino_number, dialog_text)
                     End If
                 End If
             Else
@@ -163,17 +163,17 @@ Partial Public Class MainPage
                             If type = 10 Then
                                 dialog_text &= vbCrLf & pre_text_Date.ToString("yyyy/MM/dd HH:mm:ss") & "." & pre_text_Milli.ToString("000000") & "," & receive_textArray(intcount).Trim()
                             ElseIf type = 11 Then
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, receive_textArray(intcount).Trim())
                             ElseIf type = 12 Then
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, receive_textArray(intcount).Trim())
                             End If
                         End If
                     Next
                     pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
-                    report_text(ardunio_number) = dialog_text
+                    report_text(arduino_number) = dialog_text
                     worker.ReportProgress(int_countData)
                     If int_countData = 0 Then
-                        WriteData_ByRunMode_BW(ardunio_number, dialog_text)
+                        WriteData_ByRunMode_BW(arduino_number, dialog_text)
                     End If
                 End If
             End If
@@ -184,13 +184,13 @@ Partial Public Class MainPage
         If type = 5 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
 
                 If Not recive_text = "" Then
-                    receive_textArray = recive_text.Split(CrpLf_Str)
+                    receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
                     ' int_countData is the logging state: 7 means not writing and 0 means writing
@@ -199,7 +199,7 @@ Partial Public Class MainPage
                     ' device is silent takes effect at the next incoming data.
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             ' Clearing full_text and the batch count here keeps lines received
                             ' before logging started out of the new file.
@@ -212,11 +212,11 @@ Partial Public Class MainPage
                             ' to four reports' worth of lines, held since the last batch write,
                             ' would be lost.
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             ' Moving follows the final write so that the moved file already holds
                             ' every buffered line.
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -240,7 +240,7 @@ Partial Public Class MainPage
                         End If
                         ' ReportProgress carries only int_countData, and the text reaches the
                         ' handler through report_text, so the text must be stored first.
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
@@ -250,7 +250,7 @@ Partial Public Class MainPage
                         ' while int_countData is 7 are cleared without being written.
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -272,18 +272,18 @@ Partial Public Class MainPage
         ElseIf type = 0 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
 
                 If Not recive_text = "" Then
-                    receive_textArray = recive_text.Split(CrpLf_Str)
+                    receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -291,9 +291,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -368,14 +368,14 @@ Partial Public Class MainPage
                             pre_text_Milli = nowMilli
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -395,18 +395,18 @@ Partial Public Class MainPage
         ElseIf type = 1 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
 
                 If Not recive_text = "" Then
-                    receive_textArray = recive_text.Split(CrpLf_Str)
+                    receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -414,9 +414,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -425,23 +425,23 @@ Partial Public Class MainPage
                         pre_text &= receive_textArray(0).Trim()
                     Else
                         If receive_textArray.Count = 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             For intcount As Integer = 1 To receive_textArray.Count - 2
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, receive_textArray(intcount).Trim())
                             Next
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -461,18 +461,18 @@ Partial Public Class MainPage
         ElseIf type = 2 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
 
                 If Not recive_text = "" Then
-                    receive_textArray = recive_text.Split(CrpLf_Str)
+                    receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -480,9 +480,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -491,23 +491,23 @@ Partial Public Class MainPage
                         pre_text &= receive_textArray(0).Trim()
                     Else
                         If receive_textArray.Count = 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             For intcount As Integer = 1 To receive_textArray.Count - 2
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, receive_textArray(intcount).Trim())
                             Next
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -527,7 +527,7 @@ Partial Public Class MainPage
         ElseIf type = 15 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
@@ -540,7 +540,7 @@ Partial Public Class MainPage
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -548,9 +548,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -568,14 +568,14 @@ Partial Public Class MainPage
                             Next
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -595,7 +595,7 @@ Partial Public Class MainPage
         ElseIf type = 10 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
@@ -608,7 +608,7 @@ Partial Public Class MainPage
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -616,9 +616,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -669,14 +669,14 @@ Partial Public Class MainPage
                             pre_text_Milli = nowMilli
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -696,7 +696,7 @@ Partial Public Class MainPage
         ElseIf type = 11 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
@@ -707,7 +707,7 @@ Partial Public Class MainPage
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -715,9 +715,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -726,23 +726,23 @@ Partial Public Class MainPage
                         pre_text &= receive_textArray(0).Trim()
                     Else
                         If receive_textArray.Count = 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             For intcount As Integer = 1 To receive_textArray.Count - 2
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, receive_textArray(intcount).Trim())
                             Next
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -762,7 +762,7 @@ Partial Public Class MainPage
         ElseIf type = 12 Then
             While receive_work
                 Try
-                    recive_text = ReceiveSerialData(ardunio_number)
+                    recive_text = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     recive_text = ""
                 End Try
@@ -773,7 +773,7 @@ Partial Public Class MainPage
 
                     If int_countData = 7 Then
                         If Auto_Receive_Switch = True Then
-                            Auto_Receive_create_new_file(ardunio_number)
+                            Auto_Receive_create_new_file(arduino_number)
                             int_countData = 0
                             full_text = ""
                             intNumberCount = 1
@@ -781,9 +781,9 @@ Partial Public Class MainPage
                     ElseIf int_countData = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
-                            Move_File(LogPath(ardunio_number), 1)
+                            Move_File(LogPath(arduino_number), 1)
                             int_countData = 7
                         End If
                     End If
@@ -792,23 +792,23 @@ Partial Public Class MainPage
                         pre_text &= receive_textArray(0).Trim()
                     Else
                         If receive_textArray.Count = 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             pre_text = receive_textArray(1).Trim()
                         ElseIf receive_textArray.Count > 2 Then
-                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, pre_text & receive_textArray(0).Trim())
+                            dialog_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, pre_text & receive_textArray(0).Trim())
                             For intcount As Integer = 1 To receive_textArray.Count - 2
-                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, receive_textArray(intcount).Trim())
+                                dialog_text &= vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, receive_textArray(intcount).Trim())
                             Next
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        report_text(ardunio_number) = dialog_text
+                        report_text(arduino_number) = dialog_text
                         worker.ReportProgress(int_countData)
 
                         full_text &= dialog_text
 
                         If intNumberCount = intUpDateStr Then
                             If int_countData = 0 Then
-                                WriteData_ByRunMode_BW(ardunio_number, full_text)
+                                WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
                             intNumberCount = 1
@@ -829,7 +829,7 @@ Partial Public Class MainPage
         ' A stop leaves the loop with up to four reports in full_text; they go to the file while
         ' logging.
         If int_countData = 0 And full_text <> "" Then
-            WriteData_ByRunMode_BW(ardunio_number, full_text)
+            WriteData_ByRunMode_BW(arduino_number, full_text)
         End If
     End Sub
 

@@ -10,7 +10,7 @@ Partial Class MainPage
     Public loc_x As Integer
     Public loc_y As Integer
     Public password_error_time As DateTime
-    Public worng_times As Integer
+    Public wrong_times As Integer
     Public is_load_auto_run As Boolean
     Public File_Save_Path As String
     Public File_Move_Path As String

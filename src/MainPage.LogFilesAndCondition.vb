@@ -7,36 +7,36 @@ Partial Public Class MainPage
     Inherits System.Windows.Forms.Form
 
     '一般模式寫檔案
-    Public Sub WriteData_BW(ByVal ardunio_number As Integer, ByVal TextString As String)
+    Public Sub WriteData_BW(ByVal arduino_number As Integer, ByVal TextString As String)
         ' The deadline is start + File_Time_Long seconds × files made so far. Example: 600 s with
         ' File_Save_Times 3 rotates once Now passes start + 1800 s. A rotation moves the deadline
         ' to the end of the period that holds Now, so a pause longer than a period gives one new
         ' file, not one for each period missed.
-        If Now > DateAdd("s", File_Time_Long(ardunio_number) * File_Save_Times(ardunio_number), Recive_Start_Time(ardunio_number)) Then
+        If Now > DateAdd("s", File_Time_Long(arduino_number) * File_Save_Times(arduino_number), Recive_Start_Time(arduino_number)) Then
             ' The finished file is copied before SettingFileName replaces LogPath. In the other
             ' order the new path would be archived.
-            Move_File(LogPath(ardunio_number), 0)
-            SettingFileName(ardunio_number)
+            Move_File(LogPath(arduino_number), 0)
+            SettingFileName(arduino_number)
             Debug.Print("一般模式時建立新檔案！ - " & Now.ToString("yyyy-MM-dd HH:mm:ss"))
-            Dim FS As IO.FileStream = Create(LogPath(ardunio_number)) '創建檔案
+            Dim FS As IO.FileStream = Create(LogPath(arduino_number)) '創建檔案
             ' GetBytes emits no byte-order mark, so the new file starts directly with the column
             ' header.
-            Dim byData() As Byte = New UTF8Encoding(True).GetBytes(Columns_name(ardunio_number)) '編碼baData位元組
+            Dim byData() As Byte = New UTF8Encoding(True).GetBytes(Columns_name(arduino_number)) '編碼baData位元組
             FS.Write(byData, 0, byData.Length)
             FS.Close()
-            File_Save_Times(ardunio_number) = Math.Floor(DateDiff("s", Recive_Start_Time(ardunio_number), Now) / Math.Max(File_Time_Long(ardunio_number), 1)) + 1
+            File_Save_Times(arduino_number) = Math.Floor(DateDiff("s", Recive_Start_Time(arduino_number), Now) / Math.Max(File_Time_Long(arduino_number), 1)) + 1
         End If
         Try
             ' Append mode; a failed write drops this text silently.
-            My.Computer.FileSystem.WriteAllText(LogPath(ardunio_number), TextString, True)
+            My.Computer.FileSystem.WriteAllText(LogPath(arduino_number), TextString, True)
         Catch ex As Exception
         End Try
     End Sub
 
     '單檔模式寫檔案
-    Public Sub WriteData_ByRunMode_BW(ByVal ardunio_number As Integer, ByVal TextString As String)
+    Public Sub WriteData_ByRunMode_BW(ByVal arduino_number As Integer, ByVal TextString As String)
         Try
-            My.Computer.FileSystem.WriteAllText(LogPath(ardunio_number), TextString, True)
+            My.Computer.FileSystem.WriteAllText(LogPath(arduino_number), TextString, True)
         Catch ex As Exception
         End Try
     End Sub
@@ -153,14 +153,14 @@ Partial Public Class MainPage
         Auto_Receive_Is_Working = False
     End Sub
 
-    Public Sub Recive_Data_AutoReceive_Condition(ByVal ardunio_number As Integer, ByVal worker As BackgroundWorker, ByVal e As DoWorkEventArgs)
+    Public Sub Recive_Data_AutoReceive_Condition(ByVal arduino_number As Integer, ByVal worker As BackgroundWorker, ByVal e As DoWorkEventArgs)
         Dim stopping_time As Integer = 100
         Dim ReadText As String
         Dim ReadText_Split() As String
         Dim result_text As String
-        Dim Temp_crlf_Char As String = Crlf_Char(ardunio_number)
-        Dim Temp_Transfer_Time_Seq As Boolean = Transfer_Time_Seq(ardunio_number)
-        Dim Temp_Time_Seq_Type As Integer = Time_Seq_Type(ardunio_number)
+        Dim Temp_crlf_Char As String = Crlf_Char(arduino_number)
+        Dim Temp_Transfer_Time_Seq As Boolean = Transfer_Time_Seq(arduino_number)
+        Dim Temp_Time_Seq_Type As Integer = Time_Seq_Type(arduino_number)
         Dim Temp_Condition_Number As Double
         Dim Temp_Average As Double = 0
         Dim checking_value As String
@@ -169,7 +169,7 @@ Partial Public Class MainPage
         Dim cycle_condition As Boolean
         Dim worker_times As Integer = 0
 
-        Debug.Print("port:" & ardunio_number & " start recive!")
+        Debug.Print("port:" & arduino_number & " start recive!")
 
         '設定回圈方式
         If Not Temp_crlf_Char = "" Then
@@ -185,7 +185,7 @@ Partial Public Class MainPage
 
         '輸入兩筆資料
         Try
-            ReadText = ReceiveSerialData(ardunio_number)
+            ReadText = ReceiveSerialData(arduino_number)
         Catch ex As Exception
             ReadText = "" '單筆資料
         End Try
@@ -194,9 +194,9 @@ Partial Public Class MainPage
         ReadText = ""
         Threading.Thread.Sleep(stopping_time) '停留0.1秒(可自行更改)
         ' File rotation in WriteData_BW counts from this moment, after the discarded read.
-        Recive_Start_Time(ardunio_number) = Now
+        Recive_Start_Time(arduino_number) = Now
         Try
-            ReadText = ReceiveSerialData(ardunio_number)
+            ReadText = ReceiveSerialData(arduino_number)
         Catch ex As Exception
             ReadText = "" '單筆資料
         End Try
@@ -216,8 +216,8 @@ Partial Public Class MainPage
                         result_text += vbCrLf & ReadText_Split(i).Trim
                     Next
                     checking_value = ReadText_Split(ReadText_Split.Count - 1).Trim
-                    report_text(ardunio_number) = result_text
-                    ' The records travel in report_text(ardunio_number), set just above;
+                    report_text(arduino_number) = result_text
+                    ' The records travel in report_text(arduino_number), set just above;
                     ' worker_times is always 0.
                     worker.ReportProgress(worker_times)
 
@@ -264,7 +264,7 @@ Partial Public Class MainPage
                         result_text += vbCrLf & ReadText_Split(i).Trim
                     Next
                     checking_value = ReadText_Split(ReadText_Split.Count - 1).Trim
-                    report_text(ardunio_number) = result_text
+                    report_text(arduino_number) = result_text
                     worker.ReportProgress(worker_times)
 
                     Try
@@ -308,7 +308,7 @@ Partial Public Class MainPage
             ' per pass, about every read plus 100 ms.
             While checking1 = True
                 Try
-                    ReadText = ReceiveSerialData(ardunio_number)
+                    ReadText = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     ReadText = "" '單筆資料
                 End Try
@@ -337,7 +337,7 @@ Partial Public Class MainPage
                             Next
                             checking_value = ReadText_Split(ReadText_Split.Count - 1).Trim
                         End If
-                        report_text(ardunio_number) = result_text
+                        report_text(arduino_number) = result_text
                         worker.ReportProgress(worker_times)
                         Temp_Average = 0
 
@@ -400,7 +400,7 @@ Partial Public Class MainPage
         Else
             While checking1 = True
                 Try
-                    ReadText = ReceiveSerialData(ardunio_number)
+                    ReadText = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     ReadText = "" '單筆資料
                 End Try
@@ -423,7 +423,7 @@ Partial Public Class MainPage
                             Next
                             checking_value = ReadText_Split(ReadText_Split.Count - 1).Trim
                         End If
-                        report_text(ardunio_number) = result_text
+                        report_text(arduino_number) = result_text
                         worker.ReportProgress(worker_times)
                         Temp_Average = 0
 

@@ -10,31 +10,31 @@ Partial Public Class MainPage
 
     ''' <summary>
     ''' Reads one port on a BackgroundWorker thread until cancellation. Every per-port array used
-    ''' here must have an entry at ardunio_number. Text arrives in arbitrary chunks, so the
+    ''' here must have an entry at arduino_number. Text arrives in arbitrary chunks, so the
     ''' unterminated tail of each chunk is kept in Last_Time_Str and prefixed to the first line of
     ''' the next chunk.
     ''' </summary>
-    Public Sub Recive_Data(ByVal ardunio_number As Integer, ByVal worker As BackgroundWorker, ByVal e As DoWorkEventArgs)
+    Public Sub Recive_Data(ByVal arduino_number As Integer, ByVal worker As BackgroundWorker, ByVal e As DoWorkEventArgs)
         'https://msdn.microsoft.com/en-us/library/system.io.ports.serialport.readexisting(v=vs.110).aspx
         Dim buf As String = ""
         Dim buf_count As Integer = 1
         Dim buf_max As Integer = 5
         Dim Received_Data As String
         Dim Read_Test As String
-        Dim time_test As String
+        Dim time_text As String
         ''''''''''
         Dim delay_time As Integer = 100
         '100 ms
-        Dim Crlf_Char_Str As String = Crlf_Char(ardunio_number)
-        Dim Transfer_Time_Seq_Status As Boolean = Transfer_Time_Seq(ardunio_number)
-        Dim Time_Seq_Type_num As Integer = Time_Seq_Type(ardunio_number)
+        Dim Crlf_Char_Str As String = Crlf_Char(arduino_number)
+        Dim Transfer_Time_Seq_Status As Boolean = Transfer_Time_Seq(arduino_number)
+        Dim Time_Seq_Type_num As Integer = Time_Seq_Type(arduino_number)
         Dim split_str() As String
         Dim Last_Time_Str As String
         Dim RecivTime_Second As Date
         Dim RecivTime_Microsec As Integer
         Dim write_text As Boolean = True
         Dim Reading_Mode As Integer
-        Debug.Print("port:" & ardunio_number & " start recive!")
+        Debug.Print("port:" & arduino_number & " start recive!")
         ''''''''''
         If Crlf_Char_Str <> "" Then
             ' Reading_Mode 0-5 split on Crlf_Char_Str and 10-15 split on CR. Time_Seq_Type 0, 1 or
@@ -74,24 +74,24 @@ Partial Public Class MainPage
         '11: CRLF-millis()
         '12: CRLF-micros()
         '15: CRLF-Time-seq-Milli(寫入時不轉乘)
-        Received_Data = ReceiveSerialData(ardunio_number)
+        Received_Data = ReceiveSerialData(arduino_number)
         '丟掉第一筆資料
         Received_Data = ""
         ' The read above only empties the port of data received before start. This pause lets
         ' fresh data build up before the first kept read.
         Thread.Sleep(delay_time)
         '取第1筆資料
-        Recive_Start_Time(ardunio_number) = Now()
+        Recive_Start_Time(arduino_number) = Now()
         ' The stamping loops start from this time when the first kept chunk holds no separator.
-        RecivTime_Second = Recive_Start_Time(ardunio_number)
+        RecivTime_Second = Recive_Start_Time(arduino_number)
         RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
         Try
-            Received_Data = ReceiveSerialData(ardunio_number)
+            Received_Data = ReceiveSerialData(arduino_number)
         Catch ex As Exception
             Received_Data = ""
         End Try
         'check update report and write mode
-        Dim Check_Status_Reuslt As Integer = Check_Recive_Status(ardunio_number)
+        Dim Check_Status_Result As Integer = Check_Recive_Status(arduino_number)
         If Received_Data <> "" Then
             If Reading_Mode < 10 Then
                 ' First chunk after start: piece 0 is skipped because the loops start at 1, since
@@ -111,28 +111,28 @@ Partial Public Class MainPage
                     RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     For string_prop = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
-                            time_test = time_test & vbCrLf & split_str(string_prop).Trim
+                            time_text = time_text & vbCrLf & split_str(string_prop).Trim
                         Else
                             'Time_Seq_Type_num = 0: CRLF-Time-seq-Milli
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
                             If Reading_Mode = 0 Then
-                                time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
                             ElseIf Reading_Mode = 1 Then
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
                             ElseIf Reading_Mode = 2 Then
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
                             End If
                         End If
                     Next
                     Last_Time_Str = split_str(split_str.Count - 1).Trim
                     'update report
-                    report_text(ardunio_number) = time_test
+                    report_text(arduino_number) = time_text
                     ' The first chunk is written at once through WriteData_ByRunMode_BW, without
                     ' batching and whatever the status value.
-                    worker.ReportProgress(Check_Status_Reuslt)
+                    worker.ReportProgress(Check_Status_Result)
                     'write file
-                    WriteData_ByRunMode_BW(ardunio_number, time_test)
+                    WriteData_ByRunMode_BW(arduino_number, time_text)
                 End If
             Else
                 ' Splitting on CR alone leaves the LF of each CRLF at the front of the next piece;
@@ -150,26 +150,26 @@ Partial Public Class MainPage
                     RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                     For string_prop = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
-                            time_test = time_test & vbCrLf & split_str(string_prop).Trim
+                            time_text = time_text & vbCrLf & split_str(string_prop).Trim
                         Else
                             'Time_Seq_Type_num = 0: CRLF-Time-seq-Milli
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
                             If Reading_Mode = 10 Then
-                                time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
                             ElseIf Reading_Mode = 11 Then
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
                             ElseIf Reading_Mode = 12 Then
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
                             End If
                         End If
                     Next
                     Last_Time_Str = split_str(split_str.Count - 1).Trim
                     'update report
-                    report_text(ardunio_number) = time_test
-                    worker.ReportProgress(Check_Status_Reuslt)
+                    report_text(arduino_number) = time_text
+                    worker.ReportProgress(Check_Status_Result)
                     'write file
-                    WriteData_ByRunMode_BW(ardunio_number, time_test)
+                    WriteData_ByRunMode_BW(arduino_number, time_text)
                 End If
             End If
         End If
@@ -180,7 +180,7 @@ Partial Public Class MainPage
             ' chunks.
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -189,9 +189,9 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Crlf_Char_Str)
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         ' No separator in this chunk, so it only extends the pending line. Nothing
@@ -202,12 +202,12 @@ Partial Public Class MainPage
                             ' The carried fragment completes the first line. Both parts are
                             ' trimmed before joining, so whitespace at a read boundary inside a
                             ' line is lost.
-                            time_test = vbCrLf & Last_Time_Str & split_str(0).Trim
+                            time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Last_Time_Str & split_str(0).Trim
+                            time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & split_str(string_prop).Trim
                             Next
                             ' The last piece has no terminator yet and is held until a later chunk
                             ' completes it. It is empty when the chunk ended exactly on a
@@ -215,22 +215,22 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        ' Check_Status_Reuslt is passed as the progress percentage. report_text
+                        report_text(arduino_number) = time_text
+                        ' Check_Status_Result is passed as the progress percentage. report_text
                         ' holds only this chunk's lines, not the whole batch.
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
+                            If Check_Status_Result = 0 Then
                                 ' Every fifth chunk that contained a separator flushes buf. The
                                 ' status from the latest chunk picks the writer, and any status
                                 ' other than 0 or 1 clears buf without writing it.
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -255,7 +255,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 0 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -264,9 +264,9 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Crlf_Char_Str)
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
@@ -286,7 +286,7 @@ Partial Public Class MainPage
                             ' Output format is the date and seconds, a six-digit fraction taken
                             ' from RecivTime_Microsec, a comma, then the line. The seconds-only
                             ' format hides RecivTime_Second's own milliseconds.
-                            time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & mini_second & "," & Last_Time_Str & split_str(0).Trim
+                            time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & mini_second & "," & Last_Time_Str & split_str(0).Trim
                             ' The reference moves to now. Each line is therefore stamped with the
                             ' time of the read in which its first fragment arrived, not the read
                             ' that completed it.
@@ -297,19 +297,19 @@ Partial Public Class MainPage
                             ' Several lines arrived in one chunk, so their stamps are spread
                             ' evenly between the reference time and now instead of all sharing one
                             ' stamp.
-                            Dim Last_Recvice_time As Integer = Now.Millisecond * 1000
+                            Dim Last_Receive_time As Integer = Now.Millisecond * 1000
                             Dim delta_num As Integer
                             'mili to micro  
-                            If Last_Recvice_time < RecivTime_Microsec Then
+                            If Last_Receive_time < RecivTime_Microsec Then
                                 ' Only the millisecond field of each time is compared. When the
                                 ' current value is smaller, the second has rolled over, so one
                                 ' second is added first. Example: reference 900000, now 100000,
                                 ' split_str.Count 5 gives (100000 + 1000000 - 900000) / 4 = 50000
                                 ' per line. The Double quotient is rounded when it is stored in
                                 ' the Integer.
-                                delta_num = ((Last_Recvice_time + (1000 * 1000)) - RecivTime_Microsec) / (split_str.Count - 1)
+                                delta_num = ((Last_Receive_time + (1000 * 1000)) - RecivTime_Microsec) / (split_str.Count - 1)
                             Else
-                                delta_num = (Last_Recvice_time - RecivTime_Microsec) / (split_str.Count - 1)
+                                delta_num = (Last_Receive_time - RecivTime_Microsec) / (split_str.Count - 1)
                             End If
                             Dim delta_sec_num As Integer
                             Dim delta_ms_num As String
@@ -333,9 +333,9 @@ Partial Public Class MainPage
                                 If strstr = 0 Then
                                     ' Piece 0 completes the line carried over from the previous
                                     ' chunk, so it gets the reference time itself.
-                                    time_test = time_test & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
                                 Else
-                                    time_test = time_test & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
                                 End If
                             Next
                             ''''''''''''''''''''''
@@ -343,21 +343,21 @@ Partial Public Class MainPage
                             ' Reuses the millisecond value captured before the loop rather than
                             ' reading the clock again, so the next interval starts where this one
                             ' ended.
-                            RecivTime_Microsec = Last_Recvice_time
+                            RecivTime_Microsec = Last_Receive_time
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -378,7 +378,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 1 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -387,9 +387,9 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Crlf_Char_Str)
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
@@ -398,27 +398,27 @@ Partial Public Class MainPage
                             ' Each complete line, the first one joined with the carried fragment,
                             ' goes through Add_TimeSerial_By_Millis_BW. The tail is stored
                             ' unconverted until a later chunk completes it.
-                            time_test = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -439,7 +439,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 2 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -448,9 +448,9 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Crlf_Char_Str)
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
@@ -458,27 +458,27 @@ Partial Public Class MainPage
                         If split_str.Count = 2 Then
                             ' Same as the millis() mode, but each complete line goes through
                             ' Add_TimeSerial_By_Micros_BW.
-                            time_test = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -498,7 +498,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 15 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -507,35 +507,35 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Chr(13))
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
                     Else
                         If split_str.Count = 2 Then
-                            time_test = vbCrLf & Last_Time_Str & split_str(0).Trim
+                            time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Last_Time_Str & split_str(0).Trim
+                            time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & split_str(string_prop).Trim
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -556,7 +556,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 10 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -565,9 +565,9 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Chr(13))
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
@@ -581,20 +581,20 @@ Partial Public Class MainPage
                                     mini_second = "0" & mini_second
                                 Next
                             End If
-                            time_test = time_test & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & mini_second & "," & Last_Time_Str & split_str(0).Trim
+                            time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & mini_second & "," & Last_Time_Str & split_str(0).Trim
                             RecivTime_Second = Now()
                             RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             ' Same even spread of stamps as mode 0 when one chunk holds several
                             ' lines.
-                            Dim Last_Recvice_time As Integer = Now.Millisecond * 1000
+                            Dim Last_Receive_time As Integer = Now.Millisecond * 1000
                             Dim delta_num As Integer
                             'mili to micro  
-                            If Last_Recvice_time < RecivTime_Microsec Then
-                                delta_num = ((Last_Recvice_time + (1000 * 1000)) - RecivTime_Microsec) / (split_str.Count - 1)
+                            If Last_Receive_time < RecivTime_Microsec Then
+                                delta_num = ((Last_Receive_time + (1000 * 1000)) - RecivTime_Microsec) / (split_str.Count - 1)
                             Else
-                                delta_num = (Last_Recvice_time - RecivTime_Microsec) / (split_str.Count - 1)
+                                delta_num = (Last_Receive_time - RecivTime_Microsec) / (split_str.Count - 1)
                             End If
                             Dim delta_sec_num As Integer
                             Dim delta_ms_num As String
@@ -609,28 +609,28 @@ Partial Public Class MainPage
                                 End If
                                 'change result
                                 If strstr = 0 Then
-                                    time_test = time_test & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
                                 Else
-                                    time_test = time_test & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
                                 End If
                             Next
                             ''''''''''''''''''''''
                             RecivTime_Second = Now()
-                            RecivTime_Microsec = Last_Recvice_time
+                            RecivTime_Microsec = Last_Receive_time
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -651,7 +651,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 11 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -660,36 +660,36 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Chr(13))
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
                     Else
                         If split_str.Count = 2 Then
                             ' Same as mode 1, with lines split on CR.
-                            time_test = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Millis_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -710,7 +710,7 @@ Partial Public Class MainPage
         ElseIf Reading_Mode = 12 Then
             Do While write_text = True
                 Try
-                    Received_Data = ReceiveSerialData(ardunio_number)
+                    Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
                     Received_Data = ""
                 End Try
@@ -719,36 +719,36 @@ Partial Public Class MainPage
                     'split 
                     split_str = Received_Data.Split(Chr(13))
                     'init time
-                    time_test = ""
+                    time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
-                    Check_Status_Reuslt = Check_Recive_Status(ardunio_number)
+                    Check_Status_Result = Check_Recive_Status(arduino_number)
                     'counting read numbers
                     If split_str.Count = 1 Then
                         Last_Time_Str = Last_Time_Str & split_str(0).Trim
                     Else
                         If split_str.Count = 2 Then
                             ' Same as mode 2, with lines split on CR.
-                            time_test = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
-                            time_test = vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, Last_Time_Str & split_str(0).Trim)
+                            time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
                             For string_prop = 1 To split_str.Count - 2
-                                time_test = time_test & vbCrLf & Add_TimeSerial_By_Micros_BW(ardunio_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
                         'update report
-                        report_text(ardunio_number) = time_test
-                        worker.ReportProgress(Check_Status_Reuslt)
+                        report_text(arduino_number) = time_text
+                        worker.ReportProgress(Check_Status_Result)
                         'save string for write file
-                        buf = buf & time_test
+                        buf = buf & time_text
                         'it's ready to write file data
                         If buf_count = buf_max Then
                             'write file or report
-                            If Check_Status_Reuslt = 0 Then
-                                WriteData_BW(ardunio_number, buf)
-                            ElseIf Check_Status_Reuslt = 1 Then
-                                WriteData_ByRunMode_BW(ardunio_number, buf)
+                            If Check_Status_Result = 0 Then
+                                WriteData_BW(arduino_number, buf)
+                            ElseIf Check_Status_Result = 1 Then
+                                WriteData_ByRunMode_BW(arduino_number, buf)
                             End If
                             'reset values
                             buf = ""
@@ -769,10 +769,10 @@ Partial Public Class MainPage
         End If
         ' A stop leaves the loop with up to four chunks in buf; they are written as a full batch is.
         If buf <> "" Then
-            If Check_Status_Reuslt = 0 Then
-                WriteData_BW(ardunio_number, buf)
-            ElseIf Check_Status_Reuslt = 1 Then
-                WriteData_ByRunMode_BW(ardunio_number, buf)
+            If Check_Status_Result = 0 Then
+                WriteData_BW(arduino_number, buf)
+            ElseIf Check_Status_Result = 1 Then
+                WriteData_ByRunMode_BW(arduino_number, buf)
             End If
         End If
     End Sub

@@ -180,21 +180,21 @@ Partial Public Class MainPage
         Return status_change
     End Function
 
-    Public Sub SettingFileName(ArdunioChannel As Integer)
+    Public Sub SettingFileName(ArduinoChannel As Integer)
         ' Names are only regenerated while AutoClose is 0. Otherwise, or when the name type or
         ' save type matches none of the cases, LogPath keeps its old value.
-        If AutoClose(ArdunioChannel) = 0 Then
-            If File_Name_Type(ArdunioChannel) = "Time_" + Project_Name(ArdunioChannel) Then
+        If AutoClose(ArduinoChannel) = 0 Then
+            If File_Name_Type(ArduinoChannel) = "Time_" + Project_Name(ArduinoChannel) Then
                 If File_Save_Type = ".txt" Then
-                    LogPath(ArdunioChannel) = File_Save_Path + "\" & Now().ToString("yyyyMMddHHmmss") + "_" + Project_Name(ArdunioChannel) & ".txt"
+                    LogPath(ArduinoChannel) = File_Save_Path + "\" & Now().ToString("yyyyMMddHHmmss") + "_" + Project_Name(ArduinoChannel) & ".txt"
                 ElseIf File_Save_Type = ".csv" Then
-                    LogPath(ArdunioChannel) = File_Save_Path + "\" & Now().ToString("yyyyMMddHHmmss") + "_" + Project_Name(ArdunioChannel) & ".csv"
+                    LogPath(ArduinoChannel) = File_Save_Path + "\" & Now().ToString("yyyyMMddHHmmss") + "_" + Project_Name(ArduinoChannel) & ".csv"
                 End If
-            ElseIf File_Name_Type(ArdunioChannel) = Project_Name(ArdunioChannel) + "_Time" Then
+            ElseIf File_Name_Type(ArduinoChannel) = Project_Name(ArduinoChannel) + "_Time" Then
                 If File_Save_Type = ".txt" Then
-                    LogPath(ArdunioChannel) = File_Save_Path + "\" + Project_Name(ArdunioChannel) + "_" & Now().ToString("yyyyMMddHHmmss") & ".txt"
+                    LogPath(ArduinoChannel) = File_Save_Path + "\" + Project_Name(ArduinoChannel) + "_" & Now().ToString("yyyyMMddHHmmss") & ".txt"
                 ElseIf File_Save_Type = ".csv" Then
-                    LogPath(ArdunioChannel) = File_Save_Path + "\" + Project_Name(ArdunioChannel) + "_" & Now().ToString("yyyyMMddHHmmss") & ".csv"
+                    LogPath(ArduinoChannel) = File_Save_Path + "\" + Project_Name(ArduinoChannel) + "_" & Now().ToString("yyyyMMddHHmmss") & ".csv"
                 End If
             End If
         End If
@@ -209,22 +209,22 @@ Partial Public Class MainPage
             Dim temp_text As String
             If TextString <> "" Then
 
-                Dim ArrTest() As String = TextString.Split(",")
+                Dim ArrText() As String = TextString.Split(",")
                 New_Start_Point_Used(Port) = False
                 ' Only lines whose field count equals Columns_Quantity plus the counter field get a
                 ' timestamp. When Columns_Quantity is 0, every line does. Any other line is returned
                 ' unchanged.
-                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
+                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrText.Count - 1 Then 'Check Start Time For Where!
 
                     ' Rebases when the board counter is not above the stored start point. That
                     ' happens after a board reset, or after Start_Time_Point was set to
                     ' UInt32.MaxValue, since every counter value passes that test.
-                    If Start_Time_Point(Port) >= Int(ArrTest(0)) Then
+                    If Start_Time_Point(Port) >= Int(ArrText(0)) Then
                         A_start_time(Port) = Now()
                         Start_Millis(Port) = A_start_time(Port).Millisecond
                         ' Int floors the text. A non-numeric or negative first field throws here
                         ' and ends in the Catch.
-                        Start_Time_Point(Port) = Int(ArrTest(0))
+                        Start_Time_Point(Port) = Int(ArrText(0))
                         New_Start_Point_Used(Port) = True
                     End If
 
@@ -235,7 +235,7 @@ Partial Public Class MainPage
                         ' start, so the carry into seconds comes out right. Example: counter
                         ' 12345, start point 10000 and Start_Millis 250 give 2595, printed as the
                         ' start second plus 2 with ".595000".
-                        Outstring = Int(ArrTest(0)) - Start_Time_Point(Port) + Start_Millis(Port)
+                        Outstring = Int(ArrText(0)) - Start_Time_Point(Port) + Start_Millis(Port)
                         Dim ISNullCount As Integer
                         ' Pads to at least three digits so the last three can be cut off as the
                         ' fraction. The loop adds 3 minus the length in zeros, so "7" becomes
@@ -292,15 +292,15 @@ Partial Public Class MainPage
             Dim temp_date As String
             Dim temp_text As String
             If TextString <> "" Then
-                Dim ArrTest() As String = TextString.Split(",")
+                Dim ArrText() As String = TextString.Split(",")
                 New_Start_Point_Used(Port) = False
-                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrTest.Count - 1 Then 'Check Start Time For Where!
+                If Columns_Quantity(Port) = 0 Or Columns_Quantity(Port) = ArrText.Count - 1 Then 'Check Start Time For Where!
 
-                    If Start_Time_Point(Port) >= Int(ArrTest(0)) Then
+                    If Start_Time_Point(Port) >= Int(ArrText(0)) Then
                         A_start_time(Port) = Now()
                         ' In this mode Start_Millis holds microseconds, so 250 ms becomes 250000.
                         Start_Millis(Port) = A_start_time(Port).Millisecond * 1000
-                        Start_Time_Point(Port) = Int(ArrTest(0))
+                        Start_Time_Point(Port) = Int(ArrText(0))
                         New_Start_Point_Used(Port) = True
                     End If
 
@@ -310,7 +310,7 @@ Partial Public Class MainPage
                         ' Same offset with six fractional digits. Counter 5000000, start point
                         ' 3000000 and Start_Millis 400000 give 2400000, printed as plus 2 s with
                         ' ".400000".
-                        Outstring = Int(ArrTest(0)) - Start_Time_Point(Port) + Start_Millis(Port)
+                        Outstring = Int(ArrText(0)) - Start_Time_Point(Port) + Start_Millis(Port)
                         Dim ISNullCount As Integer
                         If Outstring.Length < 6 Then
                             ISNullCount = 5 - Outstring.Length

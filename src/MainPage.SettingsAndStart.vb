@@ -25,7 +25,7 @@ Partial Public Class MainPage
                 Dim names() As String = setting_Line(18).Trim.Split(",")
                 ' Column names are split on $, so a name may contain commas.
                 Dim columns_name_list() As String = setting_Line(19).Trim.Split("$")
-                Dim colums_list() As String = setting_Line(20).Trim.Split(",")
+                Dim columns_list() As String = setting_Line(20).Trim.Split(",")
 
                 Dim on_off() As String = setting_Line(22).Trim.Split(",")
                 Dim auto_re_list As String() = setting_Line(23).Trim().Split(",")
@@ -75,7 +75,7 @@ Partial Public Class MainPage
                     RichText_Reset_Second(i) = Int((seconds(i)))
                     Project_Name(i) = names(i)
                     Columns_name(i) = columns_name_list(i)
-                    Columns_Quantity(i) = Int(colums_list(i))
+                    Columns_Quantity(i) = Int(columns_list(i))
 
                     '--將內容載入輸入欄位中-------------------------------------
                     ArduinoNameBox(i).Text = Project_Name(i)

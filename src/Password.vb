@@ -26,13 +26,13 @@ Public Class Password
                 ' An empty entry is only reported and does not count toward the wrong-entry limit.
                 Label_Message.Text = "Not Entered yet!"
             Else
-                MainPage.worng_times = MainPage.worng_times + 1
+                MainPage.wrong_times = MainPage.wrong_times + 1
                 Label_Message.Text = "Wrong Password!"
-                If MainPage.worng_times = 3 Or MainPage.worng_times > 3 Then
+                If MainPage.wrong_times = 3 Or MainPage.wrong_times > 3 Then
                     ' The third miss blocks tries for 15 seconds and resets the count, so three
                     ' more misses start the next block.
                     MainPage.password_error_time = DateAdd("s", 15, Now)
-                    MainPage.worng_times = 0
+                    MainPage.wrong_times = 0
                     Debug.Print(MainPage.password_error_time)
                 End If
             End If
