@@ -13,10 +13,10 @@ Partial Public Class MainPage
     Public Sub Recive_Data_AutoReceive(arduino_number As Integer, worker As BackgroundWorker, e As DoWorkEventArgs)
         Dim full_text As String = ""
         ' intNumberCount counts reports in the current batch, and a batch is written when it
-        ' reaches intUpDateStr. cycletime is the sleep between reads in milliseconds, so
+        ' reaches intUpDateMax. cycletime is the sleep between reads in milliseconds, so
         ' cancellation is noticed within about one cycle after a read returns.
         Dim intNumberCount As Integer = 1
-        Dim intUpDateStr As Integer = 5
+        Dim intUpDateMax As Integer = 5
         Dim cycletime As Integer = 100
         Dim recive_text As String, dialog_text As String
         Dim receive_textArray As String()
@@ -66,7 +66,7 @@ Partial Public Class MainPage
 
         Debug.Print("cycle type: " & type)
 
-        Dim int_countData As Integer
+        Dim log_state As Integer
 
         Try
             recive_text = ReceiveSerialData(arduino_number)
@@ -95,9 +95,9 @@ Partial Public Class MainPage
         ' Otherwise state 7 waits for the switch.
         If Auto_Receive_Switch = True Then
             Auto_Receive_create_new_file(arduino_number)
-            int_countData = 0
+            log_state = 0
         Else
-            int_countData = 7
+            log_state = 7
         End If
 
         '第1筆資料要先掉落
@@ -134,8 +134,8 @@ Partial Public Class MainPage
                     Next
                     pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                     report_text(arduino_number) = dialog_text
-                    worker.ReportProgress(int_countData)
-                    If int_countData = 0 Then
+                    worker.ReportProgress(log_state)
+                    If log_state = 0 Then
                         ' Lines from the first read are written directly rather than batched in
                         ' full_text.
                         WriteData_ByRunMode_BW(arduino_number, dialog_text)
@@ -171,8 +171,8 @@ Partial Public Class MainPage
                     Next
                     pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                     report_text(arduino_number) = dialog_text
-                    worker.ReportProgress(int_countData)
-                    If int_countData = 0 Then
+                    worker.ReportProgress(log_state)
+                    If log_state = 0 Then
                         WriteData_ByRunMode_BW(arduino_number, dialog_text)
                     End If
                 End If
@@ -193,20 +193,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
-                    ' int_countData is the logging state: 7 means not writing and 0 means writing
+                    ' In log_state, 7 means not writing and 0 means writing
                     ' to the current file. It is also the value passed to ReportProgress. The
                     ' switch is only checked when a read returns text, so toggling it while the
                     ' device is silent takes effect at the next incoming data.
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             ' Clearing full_text and the batch count here keeps lines received
                             ' before logging started out of the new file.
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             ' The pending batch is written before the file is moved. Otherwise up
                             ' to four reports' worth of lines, held since the last batch write,
@@ -217,7 +217,7 @@ Partial Public Class MainPage
                             ' Moving follows the final write so that the moved file already holds
                             ' every buffered line.
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -238,18 +238,18 @@ Partial Public Class MainPage
                             ' Otherwise it is a partial line that the next read completes.
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
-                        ' ReportProgress carries only int_countData, and the text reaches the
+                        ' ReportProgress carries only log_state, and the text reaches the
                         ' handler through report_text, so the text must be stored first.
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        ' Lines are written in batches of intUpDateStr reports. intNumberCount
+                        ' Lines are written in batches of intUpDateMax reports. intNumberCount
                         ' starts at 1, so the fifth report triggers the write. Batches gathered
-                        ' while int_countData is 7 are cleared without being written.
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        ' while log_state is 7 are cleared without being written.
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -281,20 +281,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -369,12 +369,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -404,20 +404,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -435,12 +435,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -470,20 +470,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(Crlf_Char_Str)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -501,12 +501,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -538,20 +538,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(vbCrLf)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -569,12 +569,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -606,20 +606,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(vbCrLf)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -670,12 +670,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -705,20 +705,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(vbCrLf)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -736,12 +736,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -771,20 +771,20 @@ Partial Public Class MainPage
                     receive_textArray = recive_text.Split(vbCrLf)
                     dialog_text = ""
 
-                    If int_countData = 7 Then
+                    If log_state = 7 Then
                         If Auto_Receive_Switch = True Then
                             Auto_Receive_create_new_file(arduino_number)
-                            int_countData = 0
+                            log_state = 0
                             full_text = ""
                             intNumberCount = 1
                         End If
-                    ElseIf int_countData = 0 Then
+                    ElseIf log_state = 0 Then
                         If Auto_Receive_Switch = False Then
                             If Not full_text = "" Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             Move_File(LogPath(arduino_number), 1)
-                            int_countData = 7
+                            log_state = 7
                         End If
                     End If
 
@@ -802,12 +802,12 @@ Partial Public Class MainPage
                             pre_text = receive_textArray(receive_textArray.Count - 1).Trim()
                         End If
                         report_text(arduino_number) = dialog_text
-                        worker.ReportProgress(int_countData)
+                        worker.ReportProgress(log_state)
 
                         full_text &= dialog_text
 
-                        If intNumberCount = intUpDateStr Then
-                            If int_countData = 0 Then
+                        If intNumberCount = intUpDateMax Then
+                            If log_state = 0 Then
                                 WriteData_ByRunMode_BW(arduino_number, full_text)
                             End If
                             full_text = ""
@@ -828,7 +828,7 @@ Partial Public Class MainPage
         End If
         ' A stop leaves the loop with up to four reports in full_text; they go to the file while
         ' logging.
-        If int_countData = 0 And full_text <> "" Then
+        If log_state = 0 And full_text <> "" Then
             WriteData_ByRunMode_BW(arduino_number, full_text)
         End If
     End Sub

@@ -165,7 +165,7 @@ Partial Public Class MainPage
         Dim Temp_Average As Double = 0
         Dim checking_value As String
 
-        Dim checking1 As Boolean = True
+        Dim receive_work As Boolean = True
         Dim cycle_condition As Boolean
         Dim worker_times As Integer = 0
 
@@ -304,9 +304,9 @@ Partial Public Class MainPage
         Threading.Thread.Sleep(stopping_time) '停留0.1秒(可自行更改)
 
         If cycle_condition Then
-            ' checking1 never changes, so the loop ends only through cancellation, checked once
+            ' receive_work never changes, so the loop ends only through cancellation, checked once
             ' per pass, about every read plus 100 ms.
-            While checking1 = True
+            While receive_work = True
                 Try
                     ReadText = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -398,7 +398,7 @@ Partial Public Class MainPage
                 Threading.Thread.Sleep(stopping_time) '停留0.1秒(可自行更改)
             End While
         Else
-            While checking1 = True
+            While receive_work = True
                 Try
                     ReadText = ReceiveSerialData(arduino_number)
                 Catch ex As Exception

@@ -32,7 +32,7 @@ Partial Public Class MainPage
         Dim Last_Time_Str As String
         Dim RecivTime_Second As Date
         Dim RecivTime_Microsec As Integer
-        Dim write_text As Boolean = True
+        Dim receive_work As Boolean = True
         Dim Reading_Mode As Integer
         Debug.Print("port:" & arduino_number & " start recive!")
         ''''''''''
@@ -109,19 +109,19 @@ Partial Public Class MainPage
                 ElseIf split_str.Count > 2 Then
                     RecivTime_Second = Now()
                     RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
-                    For string_prop = 1 To split_str.Count - 2
+                    For line_i = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
-                            time_text = time_text & vbCrLf & split_str(string_prop).Trim
+                            time_text = time_text & vbCrLf & split_str(line_i).Trim
                         Else
                             'Time_Seq_Type_num = 0: CRLF-Time-seq-Milli
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
                             If Reading_Mode = 0 Then
-                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(line_i).Trim
                             ElseIf Reading_Mode = 1 Then
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(line_i).Trim)
                             ElseIf Reading_Mode = 2 Then
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(line_i).Trim)
                             End If
                         End If
                     Next
@@ -148,19 +148,19 @@ Partial Public Class MainPage
                 ElseIf split_str.Count > 2 Then
                     RecivTime_Second = Now()
                     RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
-                    For string_prop = 1 To split_str.Count - 2
+                    For line_i = 1 To split_str.Count - 2
                         If Transfer_Time_Seq_Status = False Then
-                            time_text = time_text & vbCrLf & split_str(string_prop).Trim
+                            time_text = time_text & vbCrLf & split_str(line_i).Trim
                         Else
                             'Time_Seq_Type_num = 0: CRLF-Time-seq-Milli
                             'Time_Seq_Type_num = 1: CRLF-Time-seq-Milli-millis()
                             'Time_Seq_Type_num = 2: CRLF-Time-seq-Milli-micros()
                             If Reading_Mode = 10 Then
-                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(string_prop).Trim
+                                time_text = time_text & vbCrLf & RecivTime_Second.ToString("yyyy/MM/dd HH:mm:ss") & "." & RecivTime_Microsec.ToString("000000") & "," & split_str(line_i).Trim
                             ElseIf Reading_Mode = 11 Then
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(line_i).Trim)
                             ElseIf Reading_Mode = 12 Then
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(line_i).Trim)
                             End If
                         End If
                     Next
@@ -175,10 +175,10 @@ Partial Public Class MainPage
         End If
         Thread.Sleep(delay_time)
         If Reading_Mode = 5 Then
-            ' write_text is never cleared, so this loop and the ones below end only through
+            ' receive_work is never cleared, so this loop and the ones below end only through
             ' cancellation. Each cycle sleeps delay_time, so data is taken in roughly 100 ms
             ' chunks.
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -206,8 +206,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & split_str(string_prop).Trim
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & split_str(line_i).Trim
                             Next
                             ' The last piece has no terminator yet and is held until a later chunk
                             ' completes it. It is empty when the chunk ended exactly on a
@@ -253,7 +253,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 0 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -314,13 +314,13 @@ Partial Public Class MainPage
                             Dim delta_sec_num As Integer
                             Dim delta_ms_num As String
 
-                            For strstr = 0 To split_str.Count - 2
+                            For line_i = 0 To split_str.Count - 2
                                 ' Each line's offset is the reference plus delta_num times its
                                 ' index. Whole seconds go to DateAdd and the remainder becomes the
                                 ' fraction. Example: 900000 + 50000 * 3 = 1050000 gives 1 second
                                 ' and 50000.
-                                delta_sec_num = Math.Floor((RecivTime_Microsec + (delta_num * strstr)) / (1000 * 1000))
-                                delta_ms_num = (RecivTime_Microsec + (delta_num * strstr)) Mod (1000 * 1000)
+                                delta_sec_num = Math.Floor((RecivTime_Microsec + (delta_num * line_i)) / (1000 * 1000))
+                                delta_ms_num = (RecivTime_Microsec + (delta_num * line_i)) Mod (1000 * 1000)
                                 ' Same six-digit padding, but here the remainder comes from an
                                 ' interpolated offset and need not be a whole number of
                                 ' milliseconds.
@@ -330,12 +330,12 @@ Partial Public Class MainPage
                                     Next
                                 End If
                                 'change result
-                                If strstr = 0 Then
+                                If line_i = 0 Then
                                     ' Piece 0 completes the line carried over from the previous
                                     ' chunk, so it gets the reference time itself.
                                     time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
                                 Else
-                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(line_i).Trim
                                 End If
                             Next
                             ''''''''''''''''''''''
@@ -376,7 +376,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 1 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -402,8 +402,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(line_i).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
@@ -437,7 +437,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 2 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -462,8 +462,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(line_i).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
@@ -496,7 +496,7 @@ Partial Public Class MainPage
                 Thread.Sleep(delay_time)
             Loop
         ElseIf Reading_Mode = 15 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -519,8 +519,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Last_Time_Str & split_str(0).Trim
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & split_str(string_prop).Trim
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & split_str(line_i).Trim
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
@@ -554,7 +554,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 10 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -599,19 +599,19 @@ Partial Public Class MainPage
                             Dim delta_sec_num As Integer
                             Dim delta_ms_num As String
 
-                            For strstr = 0 To split_str.Count - 2
-                                delta_sec_num = Math.Floor((RecivTime_Microsec + (delta_num * strstr)) / (1000 * 1000))
-                                delta_ms_num = (RecivTime_Microsec + (delta_num * strstr)) Mod (1000 * 1000)
+                            For line_i = 0 To split_str.Count - 2
+                                delta_sec_num = Math.Floor((RecivTime_Microsec + (delta_num * line_i)) / (1000 * 1000))
+                                delta_ms_num = (RecivTime_Microsec + (delta_num * line_i)) Mod (1000 * 1000)
                                 If Int(delta_ms_num) < 100000 Then
                                     For mini_len_add = 0 To 5 - delta_ms_num.Length
                                         delta_ms_num = "0" & delta_ms_num
                                     Next
                                 End If
                                 'change result
-                                If strstr = 0 Then
+                                If line_i = 0 Then
                                     time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & Last_Time_Str & split_str(0).Trim
                                 Else
-                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(strstr).Trim
+                                    time_text = time_text & vbCrLf & DateAdd("s", delta_sec_num, RecivTime_Second).ToString("yyyy/MM/dd HH:mm:ss") & "." & delta_ms_num & "," & split_str(line_i).Trim
                                 End If
                             Next
                             ''''''''''''''''''''''
@@ -649,7 +649,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 11 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -673,8 +673,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(string_prop).Trim)
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Millis_BW(arduino_number, split_str(line_i).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If
@@ -708,7 +708,7 @@ Partial Public Class MainPage
             Loop
 
         ElseIf Reading_Mode = 12 Then
-            Do While write_text = True
+            Do While receive_work = True
                 Try
                     Received_Data = ReceiveSerialData(arduino_number)
                 Catch ex As Exception
@@ -732,8 +732,8 @@ Partial Public Class MainPage
                             Last_Time_Str = split_str(1).Trim
                         ElseIf split_str.Count > 2 Then
                             time_text = vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, Last_Time_Str & split_str(0).Trim)
-                            For string_prop = 1 To split_str.Count - 2
-                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(string_prop).Trim)
+                            For line_i = 1 To split_str.Count - 2
+                                time_text = time_text & vbCrLf & Add_TimeSerial_By_Micros_BW(arduino_number, split_str(line_i).Trim)
                             Next
                             Last_Time_Str = split_str(split_str.Count - 1).Trim
                         End If

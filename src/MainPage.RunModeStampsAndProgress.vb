@@ -376,10 +376,10 @@ Partial Public Class MainPage
                 Next
 
                 'and there are more lines
-                If LinesInTextRich.Count > RichText_Reset_Second(arduino_index) Then
+                If LinesInTextRich.Count > RichText_Max_Lines(arduino_index) Then
                     ' Removes Count minus the limit plus 1 lines from the top, leaving the limit
                     ' minus 1. With 105 lines and a limit of 100, six go and 99 stay.
-                    For i As Integer = 0 To LinesInTextRich.Count - RichText_Reset_Second(arduino_index)
+                    For i As Integer = 0 To LinesInTextRich.Count - RichText_Max_Lines(arduino_index)
                         LinesInTextRich.RemoveAt(0)
                     Next i
                 End If

@@ -21,13 +21,13 @@ Partial Public Class MainPage
                 File_Move_Path = path_cont(1)
 
                 '----------------------------------------
-                Dim seconds() As String = setting_Line(17).Trim.Split(",")
+                Dim max_lines() As String = setting_Line(17).Trim.Split(",")
                 Dim names() As String = setting_Line(18).Trim.Split(",")
                 ' Column names are split on $, so a name may contain commas.
                 Dim columns_name_list() As String = setting_Line(19).Trim.Split("$")
                 Dim columns_list() As String = setting_Line(20).Trim.Split(",")
 
-                Dim on_off() As String = setting_Line(22).Trim.Split(",")
+                Dim auto_condition() As String = setting_Line(22).Trim.Split(",")
                 Dim auto_re_list As String() = setting_Line(23).Trim().Split(",")
                 For i = 0 To 7
                     Dim setting_cont() As String = setting_Line(i + 1).Trim.Split(",")
@@ -72,7 +72,7 @@ Partial Public Class MainPage
                     End If
 
                     '--初始化設定檔參數讀取------------------------------------
-                    RichText_Reset_Second(i) = Int((seconds(i)))
+                    RichText_Max_Lines(i) = Int((max_lines(i)))
                     Project_Name(i) = names(i)
                     Columns_name(i) = columns_name_list(i)
                     Columns_Quantity(i) = Int(columns_list(i))
@@ -85,10 +85,10 @@ Partial Public Class MainPage
                     NameBox(i).Text = File_Name_Type(i)
                 Next
                 '-------------------------------------------
-                Auto_Receive_Condition_index = Int(on_off(0))
-                Condition_Direction = Int(on_off(1))
-                Condition_Value = Int(on_off(2))
-                By_Average = on_off(3)
+                Auto_Receive_Condition_index = Int(auto_condition(0))
+                Condition_Direction = Int(auto_condition(1))
+                Condition_Value = Int(auto_condition(2))
+                By_Average = auto_condition(3)
 
                 For i = 0 To 7
                     Auto_Receive_Project(i) = auto_re_list(i)
@@ -105,7 +105,7 @@ Partial Public Class MainPage
                     End If
                     ' The file has 25 lines, indexes 0 to 24: paths, eight channel lines (minutes,
                     ' name type, timestamp flag, terminator, baud, time type), eight run modes,
-                    ' reset seconds, names, $-separated column names, column counts, a blank line,
+                    ' display line limits, names, $-separated column names, column counts, a blank line,
                     ' the auto-receive condition, eight auto-receive flags and the auto-receive
                     ' path. It must match the indexes read above, the copy written when no file
                     ' exists, and Original_Setting.
@@ -261,7 +261,7 @@ Partial Public Class MainPage
             RichText(i).Text = "接收模式：" & vbCrLf & RunModeType(0)
 
             '--初始化設定檔參數讀取------------------------------------
-            RichText_Reset_Second(i) = 300
+            RichText_Max_Lines(i) = 300
             ' & binds looser than +, so i + 1 is added first: i = 0 gives "Arduino 1".
             Project_Name(i) = "Arduino " & i + 1
             Columns_name(i) = "--"
@@ -530,8 +530,8 @@ Partial Public Class MainPage
         Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click
         ' Each button's Tag must hold its channel index 0 to 7, matching its position in
         ' StartButton and the other lists.
-        Dim NUMBER As Integer = Int(sender.Tag)                                                     '函數傳值，判定接下來的動作建立哪一筆資料流
-        Check_Start_Status(NUMBER)
+        Dim PortNumber As Integer = Int(sender.Tag)                                                     '函數傳值，判定接下來的動作建立哪一筆資料流
+        Check_Start_Status(PortNumber)
     End Sub
     Sub Check_Start_Status(PortNumber As Integer)
         ' The same checks run on a stop click, because On_Off_Connection chooses start or stop

@@ -37,7 +37,7 @@ Partial Public Class MainPage
     Public Baud_Rate(7) As Integer
     Public Time_Seq_Type(7) As Integer
     Public Columns_Quantity(7) As Integer
-    Public RichText_Reset_Second(7) As Integer
+    Public RichText_Max_Lines(7) As Integer
     Public DataCount(7) As Integer
     Public File_Name_Type(7) As String
     Public Crlf_Char(7) As String
@@ -197,62 +197,62 @@ Partial Public Class MainPage
         ComboBox_ComPort7.Text = "---"
         ComboBox_ComPort8.Text = "---"
     End Sub
-    Public Sub ConnectionArduino(ComName As String, BaudRate As Integer, ArduinoName As Integer)
-        RichText(ArduinoName).Text = ""
+    Public Sub ConnectionArduino(ComName As String, BaudRate As Integer, arduino_index As Integer)
+        RichText(arduino_index).Text = ""
         Try
             ' PortName cannot be changed while the port is open, so the port is closed first.
-            ArduinoPort(ArduinoName).Close()
-            ArduinoPort(ArduinoName).PortName = ComName
-            ArduinoPort(ArduinoName).DataBits = 8
+            ArduinoPort(arduino_index).Close()
+            ArduinoPort(arduino_index).PortName = ComName
+            ArduinoPort(arduino_index).DataBits = 8
             If BaudRate = 4800 Then
-                ArduinoPort(ArduinoName).BaudRate = 4800
-                RichText(ArduinoName).Text = "通訊鮑率：4800 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 4800
+                RichText(arduino_index).Text = "通訊鮑率：4800 Bit/s！"
             ElseIf BaudRate = 9600 Then
-                ArduinoPort(ArduinoName).BaudRate = 9600
-                RichText(ArduinoName).Text = "通訊鮑率：9600 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 9600
+                RichText(arduino_index).Text = "通訊鮑率：9600 Bit/s！"
             ElseIf BaudRate = 19200 Then
-                ArduinoPort(ArduinoName).BaudRate = 19200
-                RichText(ArduinoName).Text = "通訊鮑率：19200 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 19200
+                RichText(arduino_index).Text = "通訊鮑率：19200 Bit/s！"
             ElseIf BaudRate = 38400 Then
-                ArduinoPort(ArduinoName).BaudRate = 38400
-                RichText(ArduinoName).Text = "通訊鮑率：38400 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 38400
+                RichText(arduino_index).Text = "通訊鮑率：38400 Bit/s！"
             ElseIf BaudRate = 57600 Then
-                ArduinoPort(ArduinoName).BaudRate = 57600
-                RichText(ArduinoName).Text = "通訊鮑率：57600 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 57600
+                RichText(arduino_index).Text = "通訊鮑率：57600 Bit/s！"
             ElseIf BaudRate = 74880 Then
-                ArduinoPort(ArduinoName).BaudRate = 74880
-                RichText(ArduinoName).Text = "通訊鮑率：74880 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 74880
+                RichText(arduino_index).Text = "通訊鮑率：74880 Bit/s！"
             ElseIf BaudRate = 115200 Then
-                ArduinoPort(ArduinoName).BaudRate = 115200
-                RichText(ArduinoName).Text = "通訊鮑率：115200 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 115200
+                RichText(arduino_index).Text = "通訊鮑率：115200 Bit/s！"
             ElseIf BaudRate = 230400 Then
-                ArduinoPort(ArduinoName).BaudRate = 230400
-                RichText(ArduinoName).Text = "通訊鮑率：230400 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 230400
+                RichText(arduino_index).Text = "通訊鮑率：230400 Bit/s！"
             ElseIf BaudRate = 460800 Then
-                ArduinoPort(ArduinoName).BaudRate = 460800
-                RichText(ArduinoName).Text = "通訊鮑率：460800 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 460800
+                RichText(arduino_index).Text = "通訊鮑率：460800 Bit/s！"
             ElseIf BaudRate = 921600 Then
-                ArduinoPort(ArduinoName).BaudRate = 921600
-                RichText(ArduinoName).Text = "通訊鮑率：921600 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 921600
+                RichText(arduino_index).Text = "通訊鮑率：921600 Bit/s！"
             ElseIf BaudRate = 1000000 Then
-                ArduinoPort(ArduinoName).BaudRate = 1000000
-                RichText(ArduinoName).Text = "通訊鮑率：1000000 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 1000000
+                RichText(arduino_index).Text = "通訊鮑率：1000000 Bit/s！"
             ElseIf BaudRate = 2000000 Then
-                ArduinoPort(ArduinoName).BaudRate = 2000000
-                RichText(ArduinoName).Text = "通訊鮑率：2000000 Bit/s！"
+                ArduinoPort(arduino_index).BaudRate = 2000000
+                RichText(arduino_index).Text = "通訊鮑率：2000000 Bit/s！"
             Else
-                ArduinoPort(ArduinoName).BaudRate = 9600
+                ArduinoPort(arduino_index).BaudRate = 9600
             End If
-            ArduinoPort(ArduinoName).Parity = Parity.None                         ' (Parity = 同位檢查)
-            ArduinoPort(ArduinoName).StopBits = StopBits.One                      ' 停止位元
-            ArduinoPort(ArduinoName).Handshake = Handshake.None                   ' 串流控制(無)
-            ArduinoPort(ArduinoName).Encoding = Encoding.Default                  ' 與設備台請求數據時的編碼類型
-            ArduinoPort(ArduinoName).ReadTimeout = 10000                          ' 讀秒逾時為10000毫秒
-            ArduinoPort(ArduinoName).Open()
+            ArduinoPort(arduino_index).Parity = Parity.None                         ' (Parity = 同位檢查)
+            ArduinoPort(arduino_index).StopBits = StopBits.One                      ' 停止位元
+            ArduinoPort(arduino_index).Handshake = Handshake.None                   ' 串流控制(無)
+            ArduinoPort(arduino_index).Encoding = Encoding.Default                  ' 與設備台請求數據時的編碼類型
+            ArduinoPort(arduino_index).ReadTimeout = 10000                          ' 讀秒逾時為10000毫秒
+            ArduinoPort(arduino_index).Open()
         Catch ex As Exception
             ' A port that does not open is shown, and On_Off_Connection ends the start.
-            RichText(ArduinoName).Text = ex.Message
-            ArduinoOnOff(ArduinoName) = False
+            RichText(arduino_index).Text = ex.Message
+            ArduinoOnOff(arduino_index) = False
         End Try
     End Sub
 
@@ -469,7 +469,7 @@ Partial Public Class MainPage
     End Sub
     ''' <summary>
     ''' Writes the whole settings file in a fixed line order: both paths, one line per board, eight
-    ''' run modes, reset seconds, project names, column names joined by "$", column counts, a blank
+    ''' run modes, display line limits, project names, column names joined by "$", column counts, a blank
     ''' line, the auto-receive condition, the auto-receive flags and the auto-receive path.
     ''' </summary>
     Public Sub New_Save_Setting()
@@ -490,7 +490,7 @@ Partial Public Class MainPage
         ' A bad value stops the save at that board. The file is left untouched, but File_Save_Path
         ' and the arrays of earlier boards have already been updated.
         For i As Integer = 0 To 7
-            Dim del_time As String
+            Dim time_seq_flag As String
             Try
                 ' Int truncates toward negative infinity, so "2.5" is stored as 2; text that is
                 ' not a number throws and is reported.
@@ -522,20 +522,20 @@ Partial Public Class MainPage
             End If
             ' The time flag is stored as "1" or "0" instead of True or False.
             If Transfer_Time_Seq(i) Then
-                del_time = "1"
+                time_seq_flag = "1"
             Else
-                del_time = "0"
+                time_seq_flag = "0"
             End If
             SettingText = SettingText & vbCrLf &
                 File_Time_Long(i) & "," & File_Name_Type(i) & "," &
-                del_time & "," &
+                time_seq_flag & "," &
                 Crlf_Char(i) & "," & Baud_Rate(i) & "," & Time_Seq_Type(i)
         Next
         For i As Integer = 0 To 7
             SettingText = SettingText & vbCrLf & Run_Mode(i)        ' 模式更換
         Next
-        SettingText = SettingText & vbCrLf & RichText_Reset_Second(0) & "," & RichText_Reset_Second(1) & "," & RichText_Reset_Second(2) & "," & RichText_Reset_Second(3) _
-                                     & "," & RichText_Reset_Second(4) & "," & RichText_Reset_Second(5) & "," & RichText_Reset_Second(6) & "," & RichText_Reset_Second(7)
+        SettingText = SettingText & vbCrLf & RichText_Max_Lines(0) & "," & RichText_Max_Lines(1) & "," & RichText_Max_Lines(2) & "," & RichText_Max_Lines(3) _
+                                     & "," & RichText_Max_Lines(4) & "," & RichText_Max_Lines(5) & "," & RichText_Max_Lines(6) & "," & RichText_Max_Lines(7)
 
         SettingText = SettingText & vbCrLf & Project_Name(0) & "," & Project_Name(1) & "," & Project_Name(2) & "," & Project_Name(3) _
                                           & "," & Project_Name(4) & "," & Project_Name(5) & "," & Project_Name(6) & "," & Project_Name(7)

@@ -1,6 +1,6 @@
 Public Class OtherSetting
     Private NameBox As New List(Of TextBox)
-    Private ResetTimeBox As New List(Of TextBox)
+    Private MaxLinesBox As New List(Of TextBox)
     Private TitleBox As New List(Of TextBox)
     Private DataBox As New List(Of TextBox)
     Private Sub OtherSetting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -12,14 +12,14 @@ Public Class OtherSetting
         NameBox.Add(TextBox_Name6)
         NameBox.Add(TextBox_Name7)
         NameBox.Add(TextBox_Name8)
-        ResetTimeBox.Add(TextBox_ResetTime1)
-        ResetTimeBox.Add(TextBox_ResetTime2)
-        ResetTimeBox.Add(TextBox_ResetTime3)
-        ResetTimeBox.Add(TextBox_ResetTime4)
-        ResetTimeBox.Add(TextBox_ResetTime5)
-        ResetTimeBox.Add(TextBox_ResetTime6)
-        ResetTimeBox.Add(TextBox_ResetTime7)
-        ResetTimeBox.Add(TextBox_ResetTime8)
+        MaxLinesBox.Add(TextBox_ResetTime1)
+        MaxLinesBox.Add(TextBox_ResetTime2)
+        MaxLinesBox.Add(TextBox_ResetTime3)
+        MaxLinesBox.Add(TextBox_ResetTime4)
+        MaxLinesBox.Add(TextBox_ResetTime5)
+        MaxLinesBox.Add(TextBox_ResetTime6)
+        MaxLinesBox.Add(TextBox_ResetTime7)
+        MaxLinesBox.Add(TextBox_ResetTime8)
         TitleBox.Add(TextBox_Title1)
         TitleBox.Add(TextBox_Title2)
         TitleBox.Add(TextBox_Title3)
@@ -40,7 +40,7 @@ Public Class OtherSetting
         ' 1 to 8.
         For i As Integer = 0 To 7
             NameBox(i).Text = MainPage.Project_Name(i)
-            ResetTimeBox(i).Text = MainPage.RichText_Reset_Second(i)
+            MaxLinesBox(i).Text = MainPage.RichText_Max_Lines(i)
             TitleBox(i).Text = MainPage.Columns_name(i)
             DataBox(i).Text = MainPage.Columns_Quantity(i)
         Next
@@ -63,7 +63,7 @@ Public Class OtherSetting
         End Try
         Try
             For i As Integer = 0 To 7
-                intMax = Int(ResetTimeBox(i).Text)
+                intMax = Int(MaxLinesBox(i).Text)
             Next
         Catch ex As Exception
             MsgBox("重置時間必須是數字格式！")
@@ -71,7 +71,7 @@ Public Class OtherSetting
         End Try
         For i As Integer = 0 To 7
             MainPage.Project_Name(i) = NameBox(i).Text
-            MainPage.RichText_Reset_Second(i) = Int(ResetTimeBox(i).Text)
+            MainPage.RichText_Max_Lines(i) = Int(MaxLinesBox(i).Text)
             MainPage.Columns_name(i) = TitleBox(i).Text
             MainPage.Columns_Quantity(i) = Int(DataBox(i).Text)
         Next

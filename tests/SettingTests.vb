@@ -24,7 +24,7 @@ Public Class SettingTests
                  Assert.Equal({"Pump_Time", "Time_Pump"}, Main().NameBox(0).Items.Cast(Of String)())
                  Assert.Equal("Pump_Time", Main().NameBox(0).Text)
                  Assert.Equal(2, Main().Columns_Quantity(0))
-                 Assert.Equal(100, Main().RichText_Reset_Second(0))
+                 Assert.Equal(100, Main().RichText_Max_Lines(0))
 
                  Start_Board(0, "/dev/ttyUSB0")
                  Assert.True(Wait(Function() Log_Lines(Directory.GetFiles(buffer)(0)).Length > 2))
