@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports System.Data.OleDb
 Imports System.Threading
 Partial Public Class MainPage
     Inherits Form

@@ -20,7 +20,6 @@ Partial Public Class MainPage
         Dim buf_count As Integer = 1
         Dim buf_max As Integer = 5
         Dim Received_Data As String
-        Dim Read_Test As String
         Dim time_text As String
         ''''''''''
         Dim delay_time As Integer = 100
@@ -137,7 +136,7 @@ Partial Public Class MainPage
             Else
                 ' Splitting on CR alone leaves the LF of each CRLF at the front of the next piece;
                 ' Trim removes it.
-                split_str = Received_Data.Split(Chr(13))
+                split_str = Received_Data.Split(vbCr)
                 If split_str.Count = 2 Then
                     RecivTime_Second = Now()
                     RecivTime_Microsec = RecivTime_Second.Millisecond * 1000
@@ -505,7 +504,7 @@ Partial Public Class MainPage
                 'if receive nothing, do not write file
                 If Received_Data <> "" Then
                     'split 
-                    split_str = Received_Data.Split(Chr(13))
+                    split_str = Received_Data.Split(vbCr)
                     'init time
                     time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
@@ -563,7 +562,7 @@ Partial Public Class MainPage
                 'if receive nothing, do not write file
                 If Received_Data <> "" Then
                     'split 
-                    split_str = Received_Data.Split(Chr(13))
+                    split_str = Received_Data.Split(vbCr)
                     'init time
                     time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
@@ -658,7 +657,7 @@ Partial Public Class MainPage
                 'if receive nothing, do not write file
                 If Received_Data <> "" Then
                     'split 
-                    split_str = Received_Data.Split(Chr(13))
+                    split_str = Received_Data.Split(vbCr)
                     'init time
                     time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE
@@ -717,7 +716,7 @@ Partial Public Class MainPage
                 'if receive nothing, do not write file
                 If Received_Data <> "" Then
                     'split 
-                    split_str = Received_Data.Split(Chr(13))
+                    split_str = Received_Data.Split(vbCr)
                     'init time
                     time_text = ""
                     '檢查目前要執行寫檔或傳遞資料給SAVE,UPDATE

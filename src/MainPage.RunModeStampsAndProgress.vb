@@ -28,7 +28,7 @@ Partial Public Class MainPage
         Dim status_change As Integer
         ' Mode 9 marks the first call. Start at step 0 with a fresh log file.
         If Run_Status_now(arduino_index) = 9 Then
-            Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, 0), 1, 1)))
+            Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, 0), 1, 1))
             Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss") & " - 第一次執行。")
             Run_Step(arduino_index) = 0
             SettingFileName(arduino_index)
@@ -51,7 +51,7 @@ Partial Public Class MainPage
         ElseIf Run_Status_now(arduino_index) = 2 Then 'Stop Getting Data, Move File
             status_change = 5
         ElseIf Run_Status_now(arduino_index) = 3 Then 'Start Sending and Wait
-            Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, 0), 1, 1)))
+            Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, 0), 1, 1))
             Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
             Run_Step(arduino_index) = 0
             If Run_Status_now(arduino_index) = 5 Then
@@ -60,7 +60,7 @@ Partial Public Class MainPage
             End If
         ElseIf Run_Status_now(arduino_index) = 7 Then 'Cycle END
             If CycleTimes(arduino_index) > 1 Then
-                Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, 0), 1, 1)))
+                Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, 0), 1, 1))
                 Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                 Run_Step(arduino_index) = 0
                 If Run_Status_now(arduino_index) = 5 Then
@@ -76,7 +76,7 @@ Partial Public Class MainPage
         ' This is a plain If rather than ElseIf, so a step 0 that is mode 4, set just above, is
         ' handled in this same call. It moves to the next step and starts a new log file.
         If Run_Status_now(arduino_index) = 4 Then 'Check Time Point Mid
-            Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+            Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
             Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
             Run_Step(arduino_index) = Run_Step(arduino_index) + 1
             If Run_Status_now(arduino_index) = 5 Or Run_Status_now(arduino_index) = 6 Then
@@ -93,7 +93,7 @@ Partial Public Class MainPage
         End If
         If Run_Status_now(arduino_index) = 5 Then 'Wait for Time set and Check File
             If Now() > Check_Point_Time(arduino_index) Then
-                Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                 Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                 Run_Step(arduino_index) = Run_Step(arduino_index) + 1
 
@@ -107,14 +107,14 @@ Partial Public Class MainPage
                         ' The step after this 4 is the end marker on the last cycle. Jump to 7
                         ' without rotating the file, so the next call reaches the Cycle END branch
                         ' and returns 5.
-                        Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                        Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                         Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                         Debug.Print("END!")
                         status_change = 3
                     Else
                         ' Otherwise the 4 step is used up here. Run_Step moves past it and the log
                         ' file is rotated before the wait for the following mode is set.
-                        Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                        Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                         Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                         Run_Step(arduino_index) = Run_Step(arduino_index) + 1
                         Move_File(LogPath(arduino_index), 0)
@@ -142,7 +142,7 @@ Partial Public Class MainPage
             If Now() > Check_Point_Time(arduino_index) Then
                 ' Makes the first line after the pause start a new time base for the timestamps.
                 Start_Time_Point(arduino_index) = UInt32.MaxValue
-                Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                 Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                 Run_Step(arduino_index) = Run_Step(arduino_index) + 1
                 If Run_Status_now(arduino_index) = 5 Then
@@ -152,11 +152,11 @@ Partial Public Class MainPage
                 ElseIf Run_Status_now(arduino_index) = 4 Then
                     'check END
                     If Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1) = "7" And CycleTimes(arduino_index) < 2 Then
-                        Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                        Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                         Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                         status_change = 3
                     Else
-                        Run_Status_now(arduino_index) = CInt(Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1)))
+                        Run_Status_now(arduino_index) = Int(Mid(RunModeStatus(arduino_index, Run_Step(arduino_index) + 1), 1, 1))
                         Debug.Print("模式切換為：" & Run_Status_now(arduino_index) & " " & Now().ToString("yyyy-MM-dd HH:mm:ss"))
                         Run_Step(arduino_index) = Run_Step(arduino_index) + 1
                         Move_File(LogPath(arduino_index), 0)

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class MainPage
     Inherits System.Windows.Forms.Form
     'Sub/Set 相關設定
-    '2.儲存設定檔
+    '儲存設定檔
     Sub New_Load_Setting()
         If My.Computer.FileSystem.FileExists(SettingPath) Then
             Try
@@ -36,7 +36,7 @@ Partial Public Class MainPage
                     Run_Mode(i) = setting_Line(i + 9).Trim
                     Transfer_RunMode(Run_Mode(i), i)
                     '--設定部分----------------------------------------------
-                    '檔案時長(min)
+                    '檔案時長(s)
                     File_Time_Long(i) = Int((setting_cont(0)))
                     '檔案命名型態
                     File_Name_Type(i) = setting_cont(1)
@@ -211,7 +211,7 @@ Partial Public Class MainPage
             Original_Setting()
         End If
     End Sub
-    '3.初始化設定參數
+    '初始化設定參數
     Sub Original_Setting()
         '--路徑部分----------------------------------------------
         TextBox_BufferPath.Text = "C:\ArduinoReceive"
@@ -224,7 +224,7 @@ Partial Public Class MainPage
 
         '--設定部分----------------------------------------------
         For i = 0 To 7
-            '檔案時長(min)
+            '檔案時長(s)
             File_Time_Long(i) = 60
             '是否添加時間序
             Transfer_Time_Seq(i) = False
@@ -284,7 +284,7 @@ Partial Public Class MainPage
         By_Average = False
         Condition_Value = 0
     End Sub
-    '4.讀取每個接收的開關狀態設定
+    '讀取每個接收的開關狀態設定
     Sub Load_Run_Status()
         '讀取自動啟動檔案
         If My.Computer.FileSystem.FileExists(AutoRunPath) Then
@@ -323,8 +323,7 @@ Partial Public Class MainPage
                     ' clicked.
                     If CDbl(start_status(i)) = 1 And
                         port_boolean(i) = "True" Then
-                        If ComPortBox(i).Text <> "---" And
-                            ComPortBox(i).Text <> "---" Then
+                        If ComPortBox(i).Text <> "---" Then
                             Check_Start_Status(i)
                         End If
                     End If
@@ -344,7 +343,7 @@ Partial Public Class MainPage
         End If
         '----------------------------------------------------------------
     End Sub
-    '11.加入物件進入函數中
+    '加入物件進入函數中
     Sub add_list()
         ' Index n - 1 holds the label for mode digit n, the same text Transfer_RunMode writes.
         RunModeType(0) = "1.持續接收"              'Mode 1
@@ -493,7 +492,7 @@ Partial Public Class MainPage
         Auto_Delete_Days.Add(TextBox_Delete_Days_08)
 
     End Sub
-    '13.轉換接收模式
+    '轉換接收模式
     Sub Transfer_RunMode(ByVal runmode_string As String,
                         ByVal arduino_index As Integer)
 

@@ -28,7 +28,6 @@ Partial Public Class MainPage
     Public RichText As New List(Of RichTextBox)
     Public RichBuffer As New List(Of RichTextBox)
     Public StartButton As New List(Of Button)
-    Public ArdunioTimer As New List(Of System.Threading.Timer)
     Public ArduinoNameBox As New List(Of Label)
     Public Recive_BW As New List(Of BackgroundWorker)
     Public Auto_Delete As New List(Of CheckBox)
@@ -38,7 +37,6 @@ Partial Public Class MainPage
     Public Time_Seq_Type(7) As Integer
     Public Columns_Quantity(7) As Integer
     Public RichText_Max_Lines(7) As Integer
-    Public DataCount(7) As Integer
     Public File_Name_Type(7) As String
     Public Crlf_Char(7) As String
     Public Project_Name(7) As String
@@ -165,9 +163,7 @@ Partial Public Class MainPage
         ' same layout, so its indexes match ComPortName.
         For port_i As Integer = 0 To 15                                          '將重複的COM清除只留下一個
             If ComPortName(port_i) <> "" Then
-                Dim port_i_2 As Integer
-                port_i_2 = port_i + 1
-                For port_find_i As Integer = port_i_2 To 15
+                For port_find_i As Integer = port_i + 1 To 15
                     If ComPortName(port_i) = ComPortName(port_find_i) Then
                         ComPortName(port_find_i) = ""
                     End If
