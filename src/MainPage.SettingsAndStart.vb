@@ -37,7 +37,7 @@ Partial Public Class MainPage
                     Transfer_RunMode(Run_Mode(i), i)
                     '--設定部分----------------------------------------------
                     '檔案時長(s)
-                    File_Time_Long(i) = Int((setting_cont(0)))
+                    File_Time_Long(i) = Int(setting_cont(0))
                     '檔案命名型態
                     File_Name_Type(i) = setting_cont(1)
                     '是否添加時間序
@@ -47,9 +47,9 @@ Partial Public Class MainPage
                         Transfer_Time_Seq(i) = False
                     End If
                     '換行符
-                    Crlf_Char(i) = (setting_cont(3))
+                    Crlf_Char(i) = setting_cont(3)
                     '鮑率
-                    Baud_Rate(i) = Int((setting_cont(4)))
+                    Baud_Rate(i) = Int(setting_cont(4))
                     '時間轉換
                     Time_Seq_Type(i) = Int(setting_cont(5))
                     ''將內容載入輸入欄位中
@@ -72,7 +72,7 @@ Partial Public Class MainPage
                     End If
 
                     '--初始化設定檔參數讀取------------------------------------
-                    RichText_Max_Lines(i) = Int((max_lines(i)))
+                    RichText_Max_Lines(i) = Int(max_lines(i))
                     Project_Name(i) = names(i)
                     Columns_name(i) = columns_name_list(i)
                     Columns_Quantity(i) = Int(columns_list(i))
