@@ -159,8 +159,6 @@ Partial Public Class MainPage
         Dim ReadText_Split() As String
         Dim result_text As String
         Dim Temp_crlf_Char As String = Crlf_Char(arduino_number)
-        Dim Temp_Transfer_Time_Seq As Boolean = Transfer_Time_Seq(arduino_number)
-        Dim Temp_Time_Seq_Type As Integer = Time_Seq_Type(arduino_number)
         Dim Temp_Condition_Number As Double
         Dim Temp_Average As Double = 0
         Dim checking_value As String

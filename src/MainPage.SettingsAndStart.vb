@@ -103,7 +103,7 @@ Partial Public Class MainPage
                     If My.Computer.FileSystem.DirectoryExists(SettingDir2) = False Then
                         My.Computer.FileSystem.CreateDirectory(SettingDir2)
                     End If
-                    ' The file has 25 lines, indexes 0 to 24: paths, eight channel lines (minutes,
+                    ' The file has 25 lines, indexes 0 to 24: paths, eight channel lines (seconds,
                     ' name type, timestamp flag, terminator, baud, time type), eight run modes,
                     ' display line limits, names, $-separated column names, column counts, a blank line,
                     ' the auto-receive condition, eight auto-receive flags and the auto-receive
@@ -639,7 +639,6 @@ Partial Public Class MainPage
 
         '--確認檔案時長設定
         Dim mode_cont As String() = Run_Mode(port_number).Split(",")
-        Dim signal_reset_sec_index As Integer = 0
 
         ' Debug.Print is compiled only into builds with DEBUG defined.
         Debug.Print("Port_number: " & port_number)
